@@ -12,8 +12,9 @@ Imports Microsoft.Win32
 Public Module AuthManager
 
     ' ======== CONFIG (SERVIDOR) ========
-    Private Const TOKEN_ENDPOINT As String = "https://easynet.zalrara.com/auth/token.php"
-    Private Const LOGOUT_ENDPOINT As String = "https://easynet.zalrara.com/auth/logout.php" ' <-- backend
+    ' EASYNET_AUTH_URL (p.ej. http://127.0.0.1:8765, sin "/" final), si está definida, reemplaza el servidor.
+    Private ReadOnly TOKEN_ENDPOINT As String = If(Environment.GetEnvironmentVariable("EASYNET_AUTH_URL"), "https://easynet.zalrara.com") & "/auth/token.php"
+    Private ReadOnly LOGOUT_ENDPOINT As String = If(Environment.GetEnvironmentVariable("EASYNET_AUTH_URL"), "https://easynet.zalrara.com") & "/auth/logout.php" ' <-- backend
     Private Const REFRESH_MARGIN_SECONDS As Integer = 180
     Private ReadOnly TokensPath As String =
         Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "EasyNetWV2", "tokens.json")
@@ -318,6 +319,50 @@ Public Module AuthManager
         Debug.WriteLine("[AuthManager] Logout: tokens locales eliminados (y pedido al servidor).")
 
         Return True
+    End Function
+
+    ' ======== Login (usuario y contraseña) ========
+    ' Pide tokens con la contraseña del usuario; si se niega, LastErrorReason guarda el motivo.
+    Public Async Function LoginAsync(usuario As String, password As String) As Task(Of Boolean)
+        _lastErrorReason = Nothing
+        Try
+            Using cli As New HttpClient()
+                AddDeviceHeaders(cli)
+
+                Dim form As New List(Of KeyValuePair(Of String, String)) From {
+                New KeyValuePair(Of String, String)("grant_type", "password"),
+                New KeyValuePair(Of String, String)("username", usuario),
+                New KeyValuePair(Of String, String)("password", password)
+            }
+                Using content As New FormUrlEncodedContent(form)
+                    Dim resp = Await cli.PostAsync(TOKEN_ENDPOINT, content).ConfigureAwait(False)
+                    Dim body As String = Await resp.Content.ReadAsStringAsync().ConfigureAwait(False)
+
+                    Dim parsed As TokenResponse = Nothing
+                    Try
+                        Using ms As New MemoryStream(Encoding.UTF8.GetBytes(If(body, "")))
+                            Dim ser As New DataContractJsonSerializer(GetType(TokenResponse))
+                            parsed = DirectCast(ser.ReadObject(ms), TokenResponse)
+                        End Using
+                    Catch
+                    End Try
+
+                    If resp.IsSuccessStatusCode AndAlso parsed IsNot Nothing AndAlso parsed.Ok AndAlso Not String.IsNullOrEmpty(parsed.AccessToken) Then
+                        UpdateTokens(parsed.AccessToken, parsed.RefreshToken, DateTime.UtcNow.AddSeconds(Math.Max(parsed.ExpiresIn, 60)))
+                        Return True
+                    End If
+
+                    _lastErrorReason =
+                    If(parsed Is Nothing, Nothing,
+                       If(String.IsNullOrEmpty(parsed.Reason), parsed.Error, parsed.Reason))
+                    Return False
+                End Using
+            End Using
+
+        Catch ex As Exception
+            Debug.WriteLine("[AuthManager] Excepción en login: " & ex.Message)
+            Return False
+        End Try
     End Function
 
     ' ======== Refresh (glue con backend) ========

@@ -92,6 +92,14 @@ Public Class ClassEquipos
             defaults.Add("PathBD", {New TypedValue(DxfCode.Text, "C:\EasyNet_2025\BD.xlsx")})
             defaults.Add("Tipo_planila_E", {New TypedValue(DxfCode.Text, "P1")})
             defaults.Add("PathBlocks", {New TypedValue(DxfCode.Text, "C:\EasyNet_2025\db")})
+            defaults.Add("AhpGeneral", {New TypedValue(DxfCode.Text, "14 14 14 14 14 14 16")})
+            defaults.Add("AhpPsub", {New TypedValue(DxfCode.Text, "25 25 25 25")})
+            defaults.Add("AhpRsub", {New TypedValue(DxfCode.Text, "33 33 34")})
+            defaults.Add("AhpAsub", {New TypedValue(DxfCode.Text, "100")})
+            defaults.Add("AhpCsub", {New TypedValue(DxfCode.Text, "100")})
+            defaults.Add("AhpPasub", {New TypedValue(DxfCode.Text, "33 33 34")})
+            defaults.Add("AhpLsub", {New TypedValue(DxfCode.Text, "50 50")})
+            defaults.Add("AhpCoDsub", {New TypedValue(DxfCode.Text, "33 33 34")})
 
             For Each kvp In defaults
                 Dim key As String = kvp.Key

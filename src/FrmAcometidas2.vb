@@ -67,7 +67,7 @@ Friend Class FrmAcometidas2
         mat = CStr(IIf(Chkins.Checked = True, 1, 0) & " " & IIf(Chkco.Checked = True, 1, 0) & " " & IIf(Chinsm.Checked = True, 1, 0) & " " & "0")
         ' The result must lie within PrBarR's Minimum to Maximum, 0 to 100 by default, or
         ' assigning Value throws.
-        PrBarR.Value = ProdMatrix2D(CStr(LeerValorPorClave("AhpCoDsub")), mat)
+        PrBarR.Value = ProdMatrix2D(mat, CStr(LeerValorPorClave("AhpCoDsub")))
     End Sub
 
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click

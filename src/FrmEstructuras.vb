@@ -214,11 +214,11 @@ Class FrmEstructuras
     Private Sub MaCheckedChanged(sender As Object, e As EventArgs) Handles Chkma.CheckedChanged
         ' Only the first of the four weights changes; the other three are always 0.
         Dim str As String = IIf(Chkma.Checked, 1, 0) & " 0 0 0"
-        PrBarA.Value = Funciones.ProdMatrix2D(Funciones.LeerValorPorClave("AhpAsub"), str)
+        PrBarA.Value = Funciones.ProdMatrix2D(str, Funciones.LeerValorPorClave("AhpAsub"))
     End Sub
     Private Sub McCheckedChanged(sender As Object, e As EventArgs) Handles Chkmc.CheckedChanged
         Dim str As String = IIf(Chkmc.Checked, 1, 0) & " 0 0 0"
-        PrBarC.Value = Funciones.ProdMatrix2D(Funciones.LeerValorPorClave("AhpCsub"), str)
+        PrBarC.Value = Funciones.ProdMatrix2D(str, Funciones.LeerValorPorClave("AhpCsub"))
     End Sub
     Private Sub ChkAutoArmado_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAutoArmado.CheckedChanged
         ' The armado combos are editable only while automatic armado is off.

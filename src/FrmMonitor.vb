@@ -16,7 +16,7 @@ Public Class FrmMonitor
         Dim ContaC As String
 
         Conta = Split(Funciones.CountPosteArmados(), " ")
-        ContaFin = Funciones.SumaAhp("AVFISP", "SoporteBT")
+        ContaFin = Funciones.SumaAhp("AVFISP", "BT_SOP*")
 
 
         ' ProgressBar.Value throws ArgumentOutOfRangeException outside 0 to 100, so any item
@@ -24,28 +24,28 @@ Public Class FrmMonitor
         PrBarP.Value = Funciones.ProdMatrix2D(Funciones.DivMatrix(ContaFin, Conta(0)), Funciones.LeerValorPorClave("AhpPsub"))
 
         ContaR = Funciones.CountRet()
-        ContaFin = Funciones.SumaAhp("AVFIS", "RetenidaIBT,RetenidaVBT")
+        ContaFin = Funciones.SumaAhp("AVFIS", "BT_RET_I*,BT_RET_V*")
 
         PrBarR.Value = Funciones.ProdMatrix2D(Funciones.DivMatrix(ContaFin, ContaR), Funciones.LeerValorPorClave("AhpRsub"))
 
         ContaPa = Funciones.CountPat()
-        ContaFin = Funciones.SumaAhp("AVFIS", "PatBT")
+        ContaFin = Funciones.SumaAhp("AVFIS", "BT_PAT*")
         PrBarPa.Value = Funciones.ProdMatrix2D(Funciones.DivMatrix(ContaFin, ContaPa), Funciones.LeerValorPorClave("AhpPasub"))
 
 
         ContaL = Funciones.CountLu()
-        ContaFin = Funciones.SumaAhp("AVFIS", "Luminaria")
+        ContaFin = Funciones.SumaAhp("AVFIS", "BT_ALU*")
 
         PrBarL.Value = Funciones.ProdMatrix2D(Funciones.DivMatrix(ContaFin, ContaL), Funciones.LeerValorPorClave("AhpLsub"))
 
 
         ContaCoD = Funciones.CountAcm()
-        ContaFin = Funciones.SumaAhp("AVFIS", "AcometidaLarga,AcometidaCorta")
+        ContaFin = Funciones.SumaAhp("AVFIS", "BT_ACO_L*,BT_ACO_C*")
 
         PrBarCoD.Value = Funciones.ProdMatrix2D(Funciones.DivMatrix(ContaFin, ContaCoD), Funciones.LeerValorPorClave("AhpCoDsub"))
 
 
-        ContaFin = Funciones.SumaAhp("AVFISA", "SoporteBT")
+        ContaFin = Funciones.SumaAhp("AVFISA", "BT_SOP*")
         ' Assemblies divide by Conta(0), the same pole count used for the poles bar.
         PrBarA.Value = Funciones.ProdMatrix2D(Funciones.DivMatrix(ContaFin, Conta(0)), Funciones.LeerValorPorClave("AhpAsub"))
 

@@ -99,7 +99,7 @@ Partial Public Class FrmMonitoreo
 
 #Region "Configuration de AHP General y SubAhp "
 
-    Private Sub FrmMonitoreo_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMonitoreo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The setting must hold at least seven space-separated values in the order P R A C Pa
             ' L CoD, or indexing past the end throws.

@@ -76,7 +76,7 @@ Public Class FrmPat
             IIf(Chkins.Checked, 1, 0) & " " &
             IIf(Chkre.Checked, 1, 0) & " 0"
         ' PrBarR keeps the 0 to 100 range, so the product must fall within it.
-        PrBarR.Value = Funciones.ProdMatrix2D(CStr(Funciones.LeerValorPorClave("AhpPasub")), currState)
+        PrBarR.Value = Funciones.ProdMatrix2D(currState, CStr(Funciones.LeerValorPorClave("AhpPasub")))
     End Sub
 
     Private Sub Aceptar_Click(sender As Object, e As EventArgs) Handles Aceptar.Click

@@ -60,7 +60,7 @@ Public Class FrmRet
         Dim StrAvfis As String = IIf(Chkex.Checked, 1, 0) & " " & IIf(Chkins.Checked, 1, 0) & " " & IIf(Chkre.Checked, 1, 0) & " 0"
         ' ProgressBar.Value throws if the weighted result falls outside the bar's Minimum to
         ' Maximum range, which defaults to 0 to 100.
-        PrBarR.Value = CInt(Funciones.ProdMatrix2D(CStr(Funciones.LeerValorPorClave("AhpRsub")), StrAvfis))
+        PrBarR.Value = CInt(Funciones.ProdMatrix2D(StrAvfis, CStr(Funciones.LeerValorPorClave("AhpRsub"))))
     End Sub
 
 

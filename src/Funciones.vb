@@ -797,7 +797,7 @@ Public Class Funciones
     End Function
 
     ''' <summary>
-    ''' Builds an 8-entry vector over all SoporteBT blocks. Entry 0 is their count, and entries 1–7
+    ''' Builds an 8-entry vector over all BT_SOP blocks. Entry 0 is their count, and entries 1–7
     ''' count how often each armado digit appears in ARMADOP. Example: two supports with "E3" and
     ''' "E1+E5" give "2 1 0 1 0 1 0 0".
     ''' </summary>
@@ -808,7 +808,7 @@ Public Class Funciones
         'El otro para los valores
         Dim filTipo(1) As TypedValue
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "SoporteBT"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_SOP*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda
@@ -859,7 +859,7 @@ Public Class Funciones
     End Function
 
     ''' <summary>
-    ''' Sums VANO over every SoporteBT block. CDbl parses with the current culture, the same culture
+    ''' Sums VANO over every BT_SOP block. CDbl parses with the current culture, the same culture
     ''' that turned the dimension Measurement into text when VANO was written. A non-numeric VANO
     ''' throws.
     ''' </summary>
@@ -870,7 +870,7 @@ Public Class Funciones
         'El otro para los valores
         Dim filTipo(1) As TypedValue
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "SoporteBT"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_SOP*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda
@@ -906,7 +906,7 @@ Public Class Funciones
     End Function
 
     ''' <summary>
-    ''' Counts PatBT references; the filter matches the block name exactly, wildcards aside.
+    ''' Counts BT_PAT references; the filter matches the block name exactly, wildcards aside.
     ''' </summary>
     Public Shared Function CountPat() As String
         'Solicita al documento actual
@@ -915,7 +915,7 @@ Public Class Funciones
         'El otro para los valores
         Dim filTipo(1) As TypedValue
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "PatBT"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_PAT*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda
@@ -942,7 +942,7 @@ Public Class Funciones
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
         ' A comma in a BlockName filter separates alternatives, so both block names are counted
         ' together.
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "RetenidaIBT,RetenidaVBT"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_RET_I*,BT_RET_V*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda
@@ -967,7 +967,7 @@ Public Class Funciones
         'El otro para los valores
         Dim filTipo(1) As TypedValue
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "Luminaria"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_ALU*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda
@@ -992,7 +992,7 @@ Public Class Funciones
         'El otro para los valores
         Dim filTipo(1) As TypedValue
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "AcometidaLarga,AcometidaCorta"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_ACO_L*,BT_ACO_C*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda
@@ -1054,7 +1054,7 @@ Public Class Funciones
     End Function
 
     ''' <summary>
-    ''' For each SoporteBT block, scales the first entry of AVFISC by the span length VANO and adds
+    ''' For each BT_SOP block, scales the first entry of AVFISC by the span length VANO and adds
     ''' the vectors. Example: AVFISC "2 1 0 0" with VANO 30.5 contributes "61 1 0 0".
     ''' </summary>
     Public Shared Function SumaAhpConductor(ByVal AttAhp As String) As String
@@ -1065,7 +1065,7 @@ Public Class Funciones
         'El otro para los valores
         Dim filTipo(1) As TypedValue
         filTipo.SetValue(New TypedValue(DxfCode.Start, "INSERT"), 0)
-        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "SoporteBT"), 1)
+        filTipo.SetValue(New TypedValue(DxfCode.BlockName, "BT_SOP*"), 1)
         'Crea un nuevo filtro
         Dim selFiltro As New SelectionFilter(filTipo)
         'Solicita seccionar todos los objetos selecionables y guarda

@@ -1281,6 +1281,13 @@ Public Class Herramientas
 
     End Sub
 
+    <CommandMethod("AHP")>
+    Public Sub PesosAhp()
+        Dim fx As New FrmMonitoreo
+        Application.ShowModalDialog(fx)
+
+    End Sub
+
     <CommandMethod("CMC")>
     Public Sub Cmcconductor()
         Dim fx As New FrmCMC
