@@ -90,6 +90,7 @@ Public Class Herramientas
     ' ========== GENERAR PLANILLAS ==========
 
     ' BAJA TENSION
+    <CommandMethod("PBT")>
     Public Sub GenPlanBT()
 
         ' Builds one row per BT structure: fixed attribute columns, then one count column per
