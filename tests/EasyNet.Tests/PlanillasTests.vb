@@ -16,7 +16,6 @@ Public Class PlanillasTests
 
     ''' <summary>Runs the command and reads back the sheet it saved on the desktop.</summary>
     Private Shared Function Planilla(comando As String, prefijo As String) As List(Of Dictionary(Of String, String))
-        Directory.CreateDirectory(Escritorio)
         Dim desde = Date.Now.AddSeconds(-1)
         Escribir(comando)
         Dim archivo = Directory.GetFiles(Escritorio, prefijo & "*.xlsx").OrderBy(Function(f) File.GetLastWriteTime(f)).Last()
