@@ -156,8 +156,6 @@ Public Class CaidaTension
                                     Dim CorrActual As Double = Val(GetByHandle(PrevHand, "CORRIENTESP"))
                                     Dim AcumCorr As Double = CorrActual + PrevCorrAcum
                                     UpdateAttByHandle(PrevHand, AcumCorr, "CORRIENTESP")
-                                    'Preparacion para siguiente iteración
-                                    PrevCorrAcum = AcumCorr
                                 End If
                                 PrevHand = GetByHandle(PrevHand, "PREVHANDLE")
                             Loop While PrevHand <> "0" '--------------------------------Bucle se detiene cuando llega a una derivación o a un IA
@@ -250,8 +248,6 @@ Public Class CaidaTension
                                     Dim CorrActual As Double = Val(GetByHandle(PrevHand, "CORRIENTEAP"))
                                     Dim AcumCorr As Double = CorrActual + PrevCorrAcum
                                     UpdateAttByHandle(PrevHand, AcumCorr, "CORRIENTEAP")
-                                    'Preparacion para siguiente iteración
-                                    PrevCorrAcum = AcumCorr
                                 End If
                                 PrevHand = GetByHandle(PrevHand, "PREVHANDLE")
                             Loop While PrevHand <> "0" '--------------------------------Bucle se detiene cuando llega a una derivación o a un IA

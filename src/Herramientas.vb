@@ -1424,7 +1424,7 @@ Public Class Herramientas
 
         CaidaTension.CalCaidaMT()
 
-        Dim tipo
+        Dim tipo = "SP"
         Dim tr As Transaction = Application.DocumentManager.MdiActiveDocument.Database.TransactionManager.StartTransaction()
         Dim doc As Document = Application.DocumentManager.MdiActiveDocument
         Dim dbn As Database = Application.DocumentManager.MdiActiveDocument.Database
@@ -1449,8 +1449,7 @@ Public Class Herramientas
                         Dim br1 As BlockReference = DirectCast(tr.GetObject(selObj.ObjectId, OpenMode.ForWrite, False, True), BlockReference)
 
                         If Not IsDBNull(br1) Then
-                            ' tipo is declared without a value, so "CAIDA" & tipo joins Nothing as
-                            ' an empty string and the attribute read is "CAIDA" itself.
+                            ' CaidaFullMT writes each span's drop to CAIDASP, which is read here.
                             cds = Val(Funciones.GetByEnt(br1, "CAIDA" & tipo))
                             Dim lineamod As String = Funciones.GetByEnt(br1, "HLINE")
                             objid = dbn.GetObjectId(False, New Handle(Long.Parse(lineamod, Globalization.NumberStyles.AllowHexSpecifier)), 0)

@@ -81,7 +81,7 @@ Namespace Autodesk.AutoCAD.EditorInput
                 r.Status = AskPoint(options.Message, r.PickedPoint)
                 If r.Status <> PromptStatus.OK Then Return r
                 Dim pp = r.PickedPoint
-                Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Where(
+                Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Reverse().Where(
                     Function(x) options.Allowed.Count = 0 OrElse options.Allowed.Any(Function(a) If(a.Value, x.GetType() Is a.Key, a.Key.IsInstanceOfType(x)))).OrderBy(Function(x) x.DistanceTo(pp)).FirstOrDefault()
                 If e Is Nothing Then
                     WriteMessage(vbLf & If(options.RejectMessage, "Ningún objeto encontrado."))

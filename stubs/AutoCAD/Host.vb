@@ -61,6 +61,7 @@ Namespace Autodesk.AutoCAD.Host
             Dim db = New Database(path Is Nothing, False)
             If path IsNot Nothing Then db.ReadDwgFile(path, FileShare.Read, True, "")
             Core.Application.DocumentManager.MdiActiveDocument = New Document(db, If(path, "Drawing1.dwg"))
+            For i = 1 To 5 : Core.Application.SetSystemVariable("USERI" & i, 0) : Next ' per drawing; the text format keeps none
         End Sub
 
         ''' <summary>Reads and runs commands until QUIT or the end of input.</summary>
