@@ -200,7 +200,7 @@ Public Class EditaBorraRota
                     Dim Color_Index As Integer = If(GetByHandle(LineaNueva, "TIPOCARGA").Equals("1F"), 7, 30)
                     AsignarColorABloquePorHandle(LineaNueva, Color_Index)
                 End If
-                Dim HandleL As String = GetByHandle(BlkRef.Handle.ToString, "HANDLEL")
+                Dim HandleL As String = GetByHandle(If(BloqueNuevo <> "", LineaNueva, BlkRef.Handle.ToString), "HANDLEL")
                 Dim LineaNuevaObjectID As ObjectId = db.GetObjectId(False, New Handle(Long.Parse(HandleL, NumberStyles.AllowHexSpecifier)), 0)
                 Dim LineaAcom As Line = tr.GetObject(LineaNuevaObjectID, OpenMode.ForWrite, False, True)
                 ' The drop line starts one drawing unit from the pole centre along angle a, at Z =
@@ -307,13 +307,13 @@ Public Class EditaBorraRota
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Dim BlkRef As BlockReference = tr.GetObject(per.ObjectId, OpenMode.ForRead, False, True)
             Dim BlkRef1 As BlockReference = tr.GetObject(per1.ObjectId, OpenMode.ForRead, False, True)
-            ' The two names are concatenated, so only a pair of blocks both named exactly
-            ' SoporteBT is aligned. Any other pair gets the message.
+            ' The two names are concatenated, so only a pair of blocks both named as the SoporteBT
+            ' setting is aligned. Any other pair gets the message.
             Dim Piezas As String = BlkRef.Name & BlkRef1.Name
             Select Case Piezas
-                Case "SoporteBTSoporteBT"
+                Case LeerValorPorClave("SoporteBT") & LeerValorPorClave("SoporteBT")
                     Dim lsTiposConSoportes As String() = {"MT_SOP", "MT_PD"}
-                    ' In this case BlkRef.Name is SoporteBT, so pertenece is always False here.
+                    ' In this case BlkRef.Name is the BT support, so pertenece is always False here.
                     Dim pertenece As Boolean = lsTiposConSoportes.Any(Function(prefix) BlkRef.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
 
                     Dim L0 As New Line(BlkRef.Position, BlkRef1.Position)
@@ -356,7 +356,7 @@ Public Class EditaBorraRota
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Dim BlkRef As BlockReference = tr.GetObject(per.ObjectId, OpenMode.ForRead, False, True)
             Select Case BlkRef.Name
-                Case "SoporteBT", "SoporteMT"
+                Case LeerValorPorClave("SoporteBT"), LeerValorPorClave("SoporteMT")
                     Dim FrmCon As New FrmConductores
                     Application.ShowModalDialog(FrmCon)
                     ' After FrmConductores closes, HandleBlock must hold the conductor type and an

@@ -2,7 +2,7 @@ Public Class FrmConductores
 
     Private Sub FrmConductores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         For x As Integer = 0 To MxCablesBT.Length / 4 - 1
-            CboConductores.Items.Add(MxCablesBT(0, x))
+            CboConductores.Items.Add(MxCablesBT(1, x))
         Next
     End Sub
 

@@ -72,7 +72,8 @@ Namespace Autodesk.AutoCAD.EditorInput
             Return r
         End Function
 
-        ''' <summary>The pick is a point; the nearest model-space entity of an allowed class is taken,
+        ''' <summary>The pick is a point; the nearest model-space entity of an allowed class is taken (on a tie a block, whose symbol
+        ''' covers its point, before lines and dimensions ending there; then the newest),
         ''' unless it lies on a locked layer and the options do not allow that.</summary>
         Public Function GetEntity(options As PromptEntityOptions) As PromptEntityResult
             Dim r As New PromptEntityResult
@@ -82,7 +83,7 @@ Namespace Autodesk.AutoCAD.EditorInput
                 If r.Status <> PromptStatus.OK Then Return r
                 Dim pp = r.PickedPoint
                 Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Where(
-                    Function(x) options.Allowed.Count = 0 OrElse options.Allowed.Any(Function(a) If(a.Value, x.GetType() Is a.Key, a.Key.IsInstanceOfType(x)))).OrderBy(Function(x) x.DistanceTo(pp)).FirstOrDefault()
+                    Function(x) options.Allowed.Count = 0 OrElse options.Allowed.Any(Function(a) If(a.Value, x.GetType() Is a.Key, a.Key.IsInstanceOfType(x)))).Reverse().OrderBy(Function(x) x.DistanceTo(pp)).ThenBy(Function(x) TypeOf x IsNot BlockReference).FirstOrDefault()
                 If e Is Nothing Then
                     WriteMessage(vbLf & If(options.RejectMessage, "Ningún objeto encontrado."))
                 ElseIf Not options.AllowObjectOnLockedLayer AndAlso (TryCast(lt.Find(e.Layer), LayerTableRecord)?.IsLocked).GetValueOrDefault() Then
