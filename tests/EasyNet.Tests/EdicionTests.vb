@@ -38,10 +38,12 @@ Public Class EdicionTests
                                                 conductor = f.TxtConductor.Text
                                                 f.TxtCantidad.Text = "2"
                                                 f.TextComent.Text = "Esquina"
+                                                f.CboSoportes.Text = "BT_SOP_CAC_9_300"
                                                 f.Aceptar.PerformClick()
                                             End Sub)
         Escribir("EDD", P(30, -30))
-        Dim a = Atributos(En("BT_SOP", 30, -30))
+        Dim b = En("BT_SOP_CAC_9_300", 30, -30), h = b.Handle.ToString(), a = Atributos(b)
+        Assert.Equal({h, "0/" & h, h}, {a("ESTRUCTURA"), Atributos(En("BT_SOP", 0, -30))("DELHANDLES"), Atributos(En("BT_SOP", 60, -30))("PREVHANDLE")})
         Assert.NotEqual("", cimentacion)
         Assert.Equal({cimentacion, conductor, "2", "Esquina", EasyNet.Insertar.FindKsp(conductor, False)},
                      {a("CIMENTACION"), a("TCONDUCTOR"), a("POSTE_CANT"), a("COMENTARIO"), a("KSP")})
