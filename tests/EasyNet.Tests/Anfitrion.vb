@@ -56,7 +56,7 @@ Public Module Anfitrion
     Public Sub AlAbrir(Of T As Form)(accion As Action(Of T))
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                Dim f = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(x) x.Visible)
                                 If f Is Nothing Then Return
                                 tm.Stop()
                                 tm.Dispose()
