@@ -88,7 +88,7 @@ Public Class FmExportar
 
             Dim n As Integer = 0
             Dim fila As Integer = 2
-            Dim tipo() As String = {"SoporteBT", "Subestacion"}
+            Dim tipo() As String = {"BT_SOP", "MT_SED"}
             ' The folder is listed again from Label2.Text. The export does not use the ListBox
             ' entries.
             For Each file In My.Computer.FileSystem.GetFiles(Label2.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.dwg")
@@ -142,9 +142,9 @@ Public Class FmExportar
                                 ' that the block references
                                 Dim tblRec As BlockTableRecord = _
                                  tr.GetObject(br.BlockTableRecord, OpenMode.ForRead)
-                                ' Compared exactly, case included, against the name of the
-                                ' referenced block definition.
-                                If tipo.Contains(tblRec.Name) Then
+                                ' The name of the referenced block definition starts with one of
+                                ' the prefixes, as the commands name the blocks they insert.
+                                If tipo.Any(Function(p) tblRec.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                                     Dim vdata(20) As String '20 objetos y a7 aun falta que aun no defino su lugar
 
                                     Dim Bl As Integer = 0
@@ -258,7 +258,7 @@ Public Class FmExportar
             sht.Cells(1, 2).Value = "NOMBRE"
             sht.Cells(1, 3).Value = "CIRCUITO"
             sht.Cells(1, 4).Value = "ESTRUCTURA"
-            sht.Cells(1, 5).Value = "TPOSTE"
+            sht.Cells(1, 5).Value = "CANT_POSTE"
             sht.Cells(1, 6).Value = "TPOSTE"
             sht.Cells(1, 7).Value = "ARMADOP"
             sht.Cells(1, 8).Value = "ARMADOA"
@@ -269,7 +269,7 @@ Public Class FmExportar
             sht.Cells(1, 13).Value = "RI"
             sht.Cells(1, 14).Value = "RV"
             sht.Cells(1, 15).Value = "PAT"
-            sht.Cells(1, 16).Value = "FACOM1"
+            sht.Cells(1, 16).Value = "CAJA_DERIV"
             sht.Cells(1, 17).Value = "FACOM1"
             sht.Cells(1, 18).Value = "FACOM2"
             sht.Cells(1, 19).Value = "FACOM1M"
@@ -284,7 +284,7 @@ Public Class FmExportar
             Dim fila As Integer = 2
             ' Only MT blocks are exported. Their SED attribute may point to another block by
             ' handle.
-            Dim tipo() As String = {"SoporteMT", "Hito"}
+            Dim tipo() As String = {"MT_SOP", "MT_PD"}
             For Each file In My.Computer.FileSystem.GetFiles(Label2.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.dwg")
                 Dim db As New Autodesk.AutoCAD.DatabaseServices.Database(False, True)
                 db.ReadDwgFile(file, FileOpenMode.OpenForReadAndAllShare, True, "")
@@ -327,7 +327,7 @@ Public Class FmExportar
                                 ' that the block references
                                 Dim tblRec As BlockTableRecord = _
                                  tr.GetObject(br.BlockTableRecord, OpenMode.ForRead)
-                                If tipo.Contains(tblRec.Name) Then
+                                If tipo.Any(Function(p) tblRec.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
 
                                     Dim vdata(20) As String '21 objetos
                                     Dim Bl As Integer = 0

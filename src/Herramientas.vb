@@ -1199,10 +1199,10 @@ Public Class Herramientas
         s3 &= "<styleUrl>#path0Style</styleUrl>" & vbCrLf
         ' REDES SECUNDARIAS
         ReDim tvs(1)
-        ' Only LINE entities on layer red_secundaria become paths; other entity types on that
+        ' Only LINE entities on layer Redes_Secundarias become paths; other entity types on that
         ' layer are not exported.
         tvs(0) = New TypedValue(0, "LINE")
-        tvs(1) = New TypedValue(8, "red_secundaria")
+        tvs(1) = New TypedValue(8, "Redes_Secundarias")
         Dim filters1 As New SelectionFilter(tvs)
         Dim psrs1 As PromptSelectionResult = doc.Editor.SelectAll(filters1)
 
