@@ -201,6 +201,7 @@ Public Class Insertar
                 ' The end pole is added only after its block exists.
                 AddXdataPair(PostLine, "HPPOSTE", HPoste1, tr, db, "POSTES_EXTREMOS")
                 AddXdataPair(PostLine, "TENSION", TipoTension, tr, db, "POSTES_EXTREMOS")
+                PostLine.SetDatabaseDefaults()
                 PostLine.ColorIndex = StrColor
                 PostLine.LineWeight = StrWidth
                 Dim MidP As New Point3d((DirectionP2.X + DirectionP1.X) / 2, (DirectionP2.Y + DirectionP1.Y) / 2, 0)
@@ -211,7 +212,6 @@ Public Class Insertar
                 PostLine.TransformBy(Matrix3d.Scaling(1 - 2 / PostLine.Length, MidP))
                 ' Layer is set after SetDatabaseDefaults because that call resets it to the
                 ' current layer.
-                PostLine.SetDatabaseDefaults()
                 PostLine.Layer = LayerRedes
                 btrecord.AppendEntity(PostLine)
                 tr.AddNewlyCreatedDBObject(PostLine, True)
@@ -422,9 +422,9 @@ Public Class Insertar
                                     ' A SED always gets a fixed VANO of 5.
                                     attRef.TextString = 5
                                 Case "KSP"
-                                    attRef.TextString = FindKsp(tipConductor, Poste1Type)
+                                    attRef.TextString = FindKsp(tipConductor, False)
                                 Case "KAP"
-                                    attRef.TextString = FindKap(tipConductor, Poste1Type)
+                                    attRef.TextString = FindKap(tipConductor, False)
                                 Case Else
                                     attRef.TextString = DirectCast(obj, AttributeDefinition).TextString
                             End Select
@@ -784,9 +784,9 @@ Public Class Insertar
                 ' 1-unit gap at span ends. Its start Z is 0, while the end keeps the pick's Z.
                 Dim DirectionP3 As New Point3d(DirectionP1.Coordinate(0) + System.Math.Cos(Rotacion0), DirectionP1.Coordinate(1) + System.Math.Sin(Rotacion0), 0)
                 Dim lineAco As New Line(DirectionP3, DirectionP2)
+                lineAco.SetDatabaseDefaults()
                 lineAco.ColorIndex = 3
                 lineAco.Layer = LayerRedes
-                lineAco.SetDatabaseDefaults()
                 Dim blkTableRec As BlockTableRecord = tr.GetObject(blkTable(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
                 blkTableRec.AppendEntity(lineAco)
                 tr.AddNewlyCreatedDBObject(lineAco, True)
@@ -872,9 +872,10 @@ Public Class Insertar
             Dim RotBlAco As Double = BlAco.Rotation
             ' Buscar handle del poste desde el atributo HANDLEP del bloque
             Dim handlePoste As String = GetByEnt(BlAco, "HANDLEP")
-            ' "-" counts as an empty HANDLEP, as blank text does. The murete needs a drop that is
+            ' "-" counts as an empty HANDLEP, as blank text does, and "0" is what GetByEnt gives for a
+            ' block without that attribute. The murete needs a drop that is
             ' already tied to a pole, and leaving here discards the transaction without changes.
-            If String.IsNullOrWhiteSpace(handlePoste) OrElse handlePoste = "-" Then
+            If String.IsNullOrWhiteSpace(handlePoste) OrElse handlePoste = "-" OrElse handlePoste = "0" Then
                 ed.WriteMessage("" &
                                Chr(10) & "❌ El bloque seleccionado no contiene el atributo HANDLEP.")
                 Exit Sub
@@ -1132,9 +1133,9 @@ Public Class Insertar
             trans.AddNewlyCreatedDBObject(dimension1, True)
             Dim hDim1 As String = dimension1.Handle.ToString()
             Dim PostLine1 As New Line(SP1, myMidP2)
+            PostLine1.SetDatabaseDefaults()
             PostLine1.ColorIndex = StrColor
             PostLine1.LineWeight = StrWidth
-            PostLine1.SetDatabaseDefaults()
             blkTableRec.AppendEntity(PostLine1)
             trans.AddNewlyCreatedDBObject(PostLine1, True)
             ' The first half keeps the old start pole as HPPOSTE.
@@ -1189,9 +1190,9 @@ Public Class Insertar
             UpdateAttByEnt(PostBlock1, delhand1 & "/" & hDPoste, "DELHANDLES")
             'Segmento de Vano
             Dim PostLine2 As New Line(myMidP2, SP2)
+            PostLine2.SetDatabaseDefaults()
             PostLine2.ColorIndex = StrColor
             PostLine2.LineWeight = StrWidth
-            PostLine2.SetDatabaseDefaults()
             blkTableRec.AppendEntity(PostLine2)
             trans.AddNewlyCreatedDBObject(PostLine2, True)
             ' The second half runs from the middle pole to the old end pole.

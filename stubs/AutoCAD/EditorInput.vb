@@ -72,8 +72,8 @@ Namespace Autodesk.AutoCAD.EditorInput
             Return r
         End Function
 
-        ''' <summary>The pick is a point; the nearest model-space entity of an allowed class is taken,
-        ''' unless it lies on a locked layer and the options do not allow that.</summary>
+        ''' <summary>The pick is a point; the nearest model-space entity of an allowed class is taken (on a tie
+        ''' the newest, the topmost), unless it lies on a locked layer and the options do not allow that.</summary>
         Public Function GetEntity(options As PromptEntityOptions) As PromptEntityResult
             Dim r As New PromptEntityResult
             Dim lt = DirectCast(Doc.Database.LayerTableId.Obj, LayerTable)
@@ -81,7 +81,7 @@ Namespace Autodesk.AutoCAD.EditorInput
                 r.Status = AskPoint(options.Message, r.PickedPoint)
                 If r.Status <> PromptStatus.OK Then Return r
                 Dim pp = r.PickedPoint
-                Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Where(
+                Dim e = Doc.Database.ModelSpace.Reverse().Select(Function(i) DirectCast(i.Obj, Entity)).Where(
                     Function(x) options.Allowed.Count = 0 OrElse options.Allowed.Any(Function(a) If(a.Value, x.GetType() Is a.Key, a.Key.IsInstanceOfType(x)))).OrderBy(Function(x) x.DistanceTo(pp)).FirstOrDefault()
                 If e Is Nothing Then
                     WriteMessage(vbLf & If(options.RejectMessage, "Ningún objeto encontrado."))
