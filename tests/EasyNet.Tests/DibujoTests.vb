@@ -201,8 +201,8 @@ Public Class DibujoTests
         Iniciar()
         Dim puntos = Enumerable.Range(1, 20).Select(Function(i) P(10 * i, 0))
         Escribir({"AH", P(0, 0), "ACC", P(0, 0)}.Concat(puntos).Concat({""}).ToArray())
-        ' The check runs before each pick and passes while the drawing holds at most 15 supports.
-        Assert.Equal(16, Bloques("MT_SOP").Count)
+        ' The check runs before each pick: the 16th support is not drawn without a licence.
+        Assert.Equal(15, Bloques("MT_SOP").Count)
     End Sub
 
     <Fact>

@@ -126,9 +126,9 @@ Public Class ReportesTests
         Dim puntos = coordenadas("Point")
         Assert.Equal(4, puntos.Count)
         Assert.Contains(puntos, Function(c) Cerca(c, -77.021064, -12.114235, 0))
-        ' Solo las líneas de la red secundaria (tres vanos BT); la primera va de 8660001 a 8660029 N.
+        ' Solo las líneas de la red secundaria (tres vanos BT y las dos acometidas); la primera va de 8660001 a 8660029 N.
         Dim lineas = coordenadas("LineString")
-        Assert.Equal(3, lineas.Count)
+        Assert.Equal(5, lineas.Count)
         Assert.Contains(lineas, Function(c) Cerca(c, -77.021064, -12.114226, 0, -77.021062, -12.113973, 0))
         ' El visor: Shell lanza la ruta fija de Google Earth, que aquí no existe.
         Assert.Contains("Interaction.Shell", salida)
