@@ -103,8 +103,10 @@ Namespace Autodesk.AutoCAD.Host
             Loop
         End Sub
 
-        ''' <summary>One line per model-space entity: handle, type, block, layer, colour, position, attributes, XData.</summary>
+        ''' <summary>The defined blocks, then one line per model-space entity: handle, type, block, layer, colour, position, attributes, XData.</summary>
         Private Sub List(db As Database)
+            Console.WriteLine("Bloques: " & String.Join(", ", From id As ObjectId In DirectCast(db.BlockTableId.Obj, BlockTable)
+                                                               Select n = DirectCast(id.Obj, BlockTableRecord).Name Where Not n.StartsWith("*")))
             For Each id In db.ModelSpace
                 Dim e = DirectCast(id.Obj, Entity)
                 Dim s = e.Handle.ToString() & vbTab & e.DxfName & vbTab & If(TryCast(e, BlockReference)?.Name, "-") &
