@@ -72,7 +72,7 @@ Namespace Autodesk.AutoCAD.EditorInput
             Return r
         End Function
 
-        ''' <summary>The pick is a point; the nearest model-space entity of an allowed class is taken,
+        ''' <summary>The pick is a point; the nearest model-space entity of an allowed class is taken (the newest on a tie),
         ''' unless it lies on a locked layer and the options do not allow that.</summary>
         Public Function GetEntity(options As PromptEntityOptions) As PromptEntityResult
             Dim r As New PromptEntityResult
@@ -81,7 +81,7 @@ Namespace Autodesk.AutoCAD.EditorInput
                 r.Status = AskPoint(options.Message, r.PickedPoint)
                 If r.Status <> PromptStatus.OK Then Return r
                 Dim pp = r.PickedPoint
-                Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Where(
+                Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Reverse().Where(
                     Function(x) options.Allowed.Count = 0 OrElse options.Allowed.Any(Function(a) If(a.Value, x.GetType() Is a.Key, a.Key.IsInstanceOfType(x)))).OrderBy(Function(x) x.DistanceTo(pp)).FirstOrDefault()
                 If e Is Nothing Then
                     WriteMessage(vbLf & If(options.RejectMessage, "Ningún objeto encontrado."))
