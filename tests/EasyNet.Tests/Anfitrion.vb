@@ -53,10 +53,10 @@ Public Module Anfitrion
     End Function
 
     ''' <summary>Answers the next dialog of type T once it shows; the action runs inside its modal loop.</summary>
-    Public Sub AlAbrir(Of T As Form)(accion As Action(Of T))
+    Public Sub AlAbrir(Of T As Form)(accion As Action(Of T), Optional cual As Func(Of T, Boolean) = Nothing)
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (cual Is Nothing OrElse cual(x)))
                                 If f Is Nothing Then Return
                                 tm.Stop()
                                 tm.Dispose()
@@ -68,10 +68,9 @@ Public Module Anfitrion
     ''' <summary>Closes the next message box and hands its text to the test.</summary>
     Public Sub AlMensaje(accion As Action(Of String))
         AlAbrir(Of Form)(Sub(f)
-                             If f.GetType().Name <> "MessageBoxForm" Then Return
                              accion(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                              f.Close()
-                         End Sub)
+                         End Sub, Function(f) f.GetType().Name = "MessageBoxForm")
     End Sub
 
     Public Function Dibujo() As Database
