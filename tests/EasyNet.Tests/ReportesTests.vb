@@ -36,8 +36,12 @@ Public Class ReportesTests
     End Function
 
     <Fact>
-    Public Sub GcvDejaEnExcelLaPlanillaDeCaidasDeSoportesBTySed()
+    Public Sub GcvYGpuDejanEnExcelLasPlanillasDeCaidasYDeUsuarios()
         Red()
+        Dim acometidas = Bloques("BT_ACO")
+        For i = 0 To 1
+            EasyNet.Funciones.UpdateAttByHandle(acometidas(i).Handle.ToString(), "Usuario " & i, "USUARIO")
+        Next
         Dim dibujo = Path.Combine(Carpeta(), "red.dwg")
         Escribir("SAVE " & dibujo)
         ' El libro que GCV deja abierto y sin guardar lo escribe el sustituto de Excel al terminar
@@ -48,12 +52,16 @@ Public Class ReportesTests
         Dim salida As String
         Using pr = Process.Start(psi)
             pr.StandardInput.WriteLine("GCV")
+            pr.StandardInput.WriteLine("GPU")
             pr.StandardInput.Close()
             salida = pr.StandardOutput.ReadToEnd()
             pr.WaitForExit()
         End Using
-        Dim libro = Regex.Match(salida, "Libro de Excel sin guardar: (.+\.xlsx)").Groups(1).Value
-        Using wb As New XLWorkbook(libro)
+        Dim libros = Regex.Matches(salida, "Libro de Excel sin guardar: (.+\.xlsx)").Cast(Of Match)().Select(Function(m) New XLWorkbook(m.Groups(1).Value)).ToList()
+        Dim padron = libros.Single(Function(l) l.Worksheet(1).Cell(1, 2).GetString() = "NOMBRES").Worksheet(1)
+        ' Una fila por acometida, con sus tres primeros atributos (ITEM, USUARIO, DNI).
+        Assert.Equal({"Usuario 0", "Usuario 1", ""}, {2, 3, 4}.Select(Function(f) padron.Cell(f, 2).GetString()))
+        Using wb = libros.Single(Function(l) l.Worksheets.Contains("DB"))
             Dim hoja = wb.Worksheet("DB")
             ' Una fila por estructura (SED y tres soportes), ordenadas por ESTRUCTURA.
             Dim sed = Bloques("MT_SED")(0)
