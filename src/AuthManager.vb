@@ -13,8 +13,9 @@ Public Module AuthManager
 
     ' ======== CONFIG (SERVIDOR) ========
     ' EASYNET_AUTH_URL (p.ej. http://127.0.0.1:8765, sin "/" final), si está definida, reemplaza el servidor.
-    Private ReadOnly TOKEN_ENDPOINT As String = If(Environment.GetEnvironmentVariable("EASYNET_AUTH_URL"), "https://easynet.zalrara.com") & "/auth/token.php"
-    Private ReadOnly LOGOUT_ENDPOINT As String = If(Environment.GetEnvironmentVariable("EASYNET_AUTH_URL"), "https://easynet.zalrara.com") & "/auth/logout.php" ' <-- backend
+    Private ReadOnly SERVIDOR As String = If(Environment.GetEnvironmentVariable("EASYNET_AUTH_URL"), "https://easynet.zalrara.com")
+    Private ReadOnly TOKEN_ENDPOINT As String = SERVIDOR & "/auth/token.php"
+    Private ReadOnly LOGOUT_ENDPOINT As String = SERVIDOR & "/auth/logout.php" ' <-- backend
     Private Const REFRESH_MARGIN_SECONDS As Integer = 180
     Private ReadOnly TokensPath As String =
         Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "EasyNetWV2", "tokens.json")

@@ -82,7 +82,7 @@ Namespace Autodesk.AutoCAD.EditorInput
                 r.Status = AskPoint(options.Message, r.PickedPoint)
                 If r.Status <> PromptStatus.OK Then Return r
                 Dim pp = r.PickedPoint
-                ' Reversed first so that on a tie the newest (topmost) entity wins, as in AutoCAD.
+                ' Reversed before the stable sort so that, among tied blocks, the newest (topmost) wins, as in AutoCAD.
                 Dim e = Doc.Database.ModelSpace.Select(Function(i) DirectCast(i.Obj, Entity)).Where(
                     Function(x) options.Allowed.Count = 0 OrElse options.Allowed.Any(Function(a) If(a.Value, x.GetType() Is a.Key, a.Key.IsInstanceOfType(x)))).Reverse().OrderBy(Function(x) x.DistanceTo(pp)).ThenBy(Function(x) TypeOf x IsNot BlockReference).FirstOrDefault()
                 If e Is Nothing Then

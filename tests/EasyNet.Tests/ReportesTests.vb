@@ -20,15 +20,7 @@ Public Class ReportesTests
 
     ' Contesta el siguiente diálogo común (carpeta, guardar como) desde su bucle modal.
     Private Shared Sub AlDialogo(accion As Action(Of Form))
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
-                                If d Is Nothing Then Return
-                                tm.Stop()
-                                tm.Dispose()
-                                d.BeginInvoke(Sub() accion(d))
-                            End Sub
-        tm.Start()
+        AlAbrir(accion, Function(x) x.GetType().Name = "DialogForm")
     End Sub
 
     Private Shared Function Controles(c As Control) As IEnumerable(Of Control)
