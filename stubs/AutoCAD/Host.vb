@@ -3,7 +3,8 @@
 ' loads the plug-in, opens one drawing, calls every IExtensionApplication.Initialize and then runs the
 ' commands read from standard input (prompts are answered from the lines that follow). Commands queued
 ' with SendStringToExecute run next. Besides the plug-in's commands it knows LIST, SAVE <path>,
-' OPEN <path> and QUIT. Tests drive it in-process with Program.Run (or Load + RunCommands) and
+' OPEN <path>, QUIT, a system variable's name or SETVAR (then its new value), and -LAYER (U or LO,
+' then a layer name; an empty line ends it), as AutoCAD's command line has them. Tests drive it in-process with Program.Run (or Load + RunCommands) and
 ' Program.NewDrawing.
 Imports System.IO
 Imports System.Reflection
@@ -89,17 +90,59 @@ Namespace Autodesk.AutoCAD.Host
                             DwgFile.Save(doc.Database, If(arg <> "", arg, input.ReadLine()))
                         Case "OPEN"
                             NewDrawing(If(arg <> "", arg, input.ReadLine()))
+                        Case "SETVAR"
+                            If Not Variable(If(arg <> "", arg, Leer("Nombre de variable: "))) Then Console.WriteLine("Variable desconocida.")
+                        Case "-LAYER" : Capa(doc.Database)
                         Case Else
                             Dim m As MethodInfo = Nothing
-                            If Not Commands.TryGetValue(word, m) Then
-                                Console.WriteLine("Comando desconocido """ & word & """.")
-                            Else
+                            If Commands.TryGetValue(word, m) Then
                                 m.Invoke(If(m.IsStatic, Nothing, Activator.CreateInstance(m.DeclaringType, True)), Nothing)
+                            ElseIf Not Variable(word) Then
+                                Console.WriteLine("Comando desconocido """ & word & """.")
                             End If
                     End Select
                 Catch ex As System.Exception
                     Console.WriteLine(vbLf & "Error en " & word & ": " & If(TryCast(ex, TargetInvocationException)?.InnerException, ex).ToString())
                 End Try
+            Loop
+        End Sub
+
+        ''' <summary>Prints the prompt and returns the next input line ("" at the end of input).</summary>
+        Private Function Leer(prompt As String) As String
+            Console.Write(prompt)
+            Dim l = Input.ReadLine()
+            If Input IsNot Console.In OrElse Console.IsInputRedirected Then Console.WriteLine(l)
+            Return If(l, "").Trim()
+        End Function
+
+        ''' <summary>Prompts for the system variable's new value; an empty line keeps it. False when there is no such variable.</summary>
+        Private Function Variable(name As String) As Boolean
+            Dim v As Object
+            Try
+                v = Core.Application.GetSystemVariable(name)
+            Catch ex As Runtime.Exception
+                Return False
+            End Try
+            Dim l = Leer("Nuevo valor para " & name.ToUpperInvariant() & " <" & Convert.ToString(v) & ">: ")
+            If l <> "" Then Core.Application.SetSystemVariable(name, l)
+            Return True
+        End Function
+
+        ''' <summary>-LAYER: unlocks (U) or locks (LO) the layer named next, until an empty line.</summary>
+        Private Sub Capa(db As Database)
+            Do
+                Dim op = Leer(vbLf & "Indique una opción [bloQuear(LO)/Desbloquear(U)]: ").ToUpperInvariant()
+                If op = "" Then Return
+                If op <> "U" AndAlso op <> "LO" Then
+                    Console.WriteLine("Opción no válida.")
+                    Continue Do
+                End If
+                Dim capas = DirectCast(db.LayerTableId.Obj, LayerTable), nombre = Leer("Nombre de capa: ")
+                If capas.Has(nombre) Then
+                    DirectCast(capas(nombre).Obj, LayerTableRecord).IsLocked = (op = "LO")
+                Else
+                    Console.WriteLine("No existe la capa """ & nombre & """.")
+                End If
             Loop
         End Sub
 

@@ -28,9 +28,8 @@ Public Class CaidaTests
             Dim xy = pt.Split(","c)
             Escribir("ACO", pt, P(Val(xy(0)) + 5, Val(xy(1)) + 5), "")
         Next
-        ' Ribbon button: USERI1 0 -> 1, then ViewUnViewCaidaSP. Each drop 600 W * 0.5 / (220 V * 0.9) = 1.5152 A.
-        Call New EasyNet.ToggleCommandHandlerSP().Execute(Nothing)
-        Escribir()
+        ' USERI1 typed as 1, then ViewUnViewCaidaSP. Each drop 600 W * 0.5 / (220 V * 0.9) = 1.5152 A.
+        Escribir("USERI1", "1", "ViewUnViewCaidaSP")
         Assert.Equal(1.515152, Valor(70, 60, "CORRIENTESP"), 4)
         Assert.Equal(1.515152, Valor(10, 60, "CORRIENTESP"), 4)
         Assert.Equal(4.545455, Valor(40, 60, "CORRIENTESP"), 4) ' J: its own drop and both branches
@@ -45,7 +44,7 @@ Public Class CaidaTests
         Assert.Equal(LineWeight.LineWeight030, Linea(70, 60).LineWeight)
         Assert.Equal(2S, Autodesk.AutoCAD.ApplicationServices.Core.Application.GetSystemVariable("USERI1"))
 
-        Call New EasyNet.ToggleCommandHandlerSP().Execute(Nothing)
+        Call New EasyNet.ToggleCommandHandlerSP().Execute(Nothing) ' the ribbon button: 2 -> 0, then the plain view
         Escribir()
         Assert.Equal(0, Poste(70, 60).ColorIndex)
         Assert.Equal(1, Linea(70, 60).ColorIndex)

@@ -18,15 +18,6 @@ Public Class EdicionTests
         Return Entidades(Of T)().SingleOrDefault(Function(e) e.Handle.ToString() = h)
     End Function
 
-    ''' <summary>What a user does with AutoCAD's LAYER command before ALI, EDC or EDITXDATA: unlock the network layer.</summary>
-    Private Shared Sub Desbloquear(capa As String)
-        Dim db = Dibujo()
-        Using tr = db.TransactionManager.StartTransaction()
-            CType(tr.GetObject(CType(tr.GetObject(db.LayerTableId, OpenMode.ForRead), LayerTable)(capa), OpenMode.ForWrite), LayerTableRecord).IsLocked = False
-            tr.Commit()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub EddEscribeEnElSoporteLoQueMuestraFrmEstructuras()
         Red()
@@ -160,9 +151,7 @@ Public Class EdicionTests
     <Fact>
     Public Sub AliAlineaLosSoportesEntreLosDosDesignados()
         Red()
-        Escribir("MOO", P(30, -30), P(30, -36))
-        Desbloquear("Redes_Secundarias")
-        Escribir("ALI", P(60, -30), P(0, -30))
+        Escribir("MOO", P(30, -30), P(30, -36), "-LAYER", "U", "Redes_Secundarias", "", "ALI", P(60, -30), P(0, -30))
         ' ProyectOnline takes 1.57075 for pi/2, so the pole lands within a thousandth.
         Dim b = Bloques("BT_SOP")(1)
         Assert.Equal(0, b.Position.DistanceTo(New Point3d(30, -30, 0)), 3)
@@ -172,7 +161,7 @@ Public Class EdicionTests
     <Fact>
     Public Sub EdcCambiaElConductorDelSoporteYDeLosSiguientes()
         Red()
-        Desbloquear("Redes_Secundarias")
+        Escribir("-LAYER", "U", "Redes_Secundarias", "")
         Dim nombre = ""
         AlAbrir(Of EasyNet.FrmConductores)(Sub(f)
                                                 f.CboConductores.SelectedIndex = f.CboConductores.Items.Count - 1
@@ -191,8 +180,7 @@ Public Class EdicionTests
     <Fact>
     Public Sub EditxdataCambiaUnValorQueListarXDataLineaMuestra()
         Red()
-        Desbloquear("Redes_Secundarias")
-        Escribir("EDITXDATA", P(15, -30), "POSTES_EXTREMOS", "TENSION", "MT")
+        Escribir("-LAYER", "U", "Redes_Secundarias", "", "EDITXDATA", P(15, -30), "POSTES_EXTREMOS", "TENSION", "MT")
         Dim salida = Escribir("ListarXDataLinea", P(15, -30))
         Assert.Contains("Código 1000: TENSION" & vbLf & "  Código 1000: MT", salida)
     End Sub
