@@ -51,6 +51,8 @@ Public Class CaidaTension
         Application.SetSystemVariable("LWDISPLAY", 1) 'Habilita visualización de lineas anchas
         Dim DelHands() As String = Split(GetByHandle(Hpd, "DELHANDLES"), "/")
         For i = 1 To UBound(DelHands) 'Empezamos en 1 porque en 0 siempre hay un /
+            ' MT supports only: ACC also lists here the first BT support of a circuit from its SED.
+            If Not ObtenerNombreBloquePorHandle(DelHands(i)) Like "MT_SOP*" Then Continue For
             Dim Vano As Double = Val(GetByHandle(DelHands(i), "VANO"))
             Dim AcumCorriente As Double = Val(GetByHandle(DelHands(i), "CORRIENTESP"))
             Dim kcond As Double = Val(GetByHandle(DelHands(i), "KSP"))

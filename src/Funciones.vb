@@ -116,8 +116,8 @@ Public Class Funciones
 
     ''' <summary>
     ''' Returns True when the signed-in user holds a valid cloud licence. Otherwise the drawing
-    ''' passes only while it has fewer than 15 supports in model space, so no more than 15 are
-    ''' drawn without a licence. An AutoCAD error during the check yields False.
+    ''' passes only while it has at most 15 supports in model space. An AutoCAD error during the
+    ''' check yields False.
     ''' </summary>
     Public Shared Function TestLicencia(ByVal db As Database) As Boolean
         Try
@@ -128,7 +128,7 @@ Public Class Funciones
 
             ' 🔢 Sin licencia válida: aplicar conteo local
             Dim soportes = ContarSoportes(db)
-            Return (soportes < 15)
+            Return (soportes <= 15)
 
         Catch ex As Autodesk.AutoCAD.Runtime.Exception
             Return False

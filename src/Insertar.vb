@@ -1062,8 +1062,9 @@ Public Class Insertar
             Dim hPPoste As String = GetXDataValue(pLine, "POSTES_EXTREMOS", "HPPOSTE")
             Dim hDPoste As String = GetXDataValue(pLine, "POSTES_EXTREMOS", "HDPOSTE")
             Dim Tension As String = GetXDataValue(pLine, "POSTES_EXTREMOS", "TENSION")
-            Dim SP1 As Point3d = pLine.StartPoint
-            Dim SP2 As Point3d = pLine.EndPoint
+            ' The poles at the span's ends, which ACC measures from; its line stops one unit short.
+            Dim SP1 As Point3d = DirectCast(trans.GetObject(db.GetObjectId(False, New Handle(Long.Parse(hPPoste, System.Globalization.NumberStyles.AllowHexSpecifier)), 0), OpenMode.ForRead), BlockReference).Position
+            Dim SP2 As Point3d = DirectCast(trans.GetObject(db.GetObjectId(False, New Handle(Long.Parse(hDPoste, System.Globalization.NumberStyles.AllowHexSpecifier)), 0), OpenMode.ForRead), BlockReference).Position
             MsgBox(Tension)
             ' A TENSION of "MT" selects the MT defaults, and any other value selects BT.
             Dim BloqSoporte As String = LeerValorPorClave(If(Tension.Equals("MT"), "SoporteMT", "SoporteBT"))
@@ -1132,7 +1133,7 @@ Public Class Insertar
             blkTableRec.AppendEntity(dimension1)
             trans.AddNewlyCreatedDBObject(dimension1, True)
             Dim hDim1 As String = dimension1.Handle.ToString()
-            Dim PostLine1 As New Line(SP1, myMidP2)
+            Dim PostLine1 As New Line(pLine.StartPoint, myMidP2)
             PostLine1.SetDatabaseDefaults()
             PostLine1.ColorIndex = StrColor
             PostLine1.LineWeight = StrWidth
@@ -1140,6 +1141,7 @@ Public Class Insertar
             trans.AddNewlyCreatedDBObject(PostLine1, True)
             ' The first half keeps the old start pole as HPPOSTE.
             AddXdataPair(PostLine1, "HPPOSTE", hPPoste, trans, db, "POSTES_EXTREMOS")
+            AddXdataPair(PostLine1, "TENSION", Tension, trans, db, "POSTES_EXTREMOS")
             Dim HPostLine1 As String = PostLine1.Handle.ToString()
             Dim btrecord As BlockTableRecord = DirectCast(trans.GetObject(blkTable(BloqSoporte), OpenMode.ForRead, False), BlockTableRecord)
             Dim PostBlock1 As New BlockReference(myMidP2, btrecord.ObjectId)
@@ -1167,6 +1169,12 @@ Public Class Insertar
                                     attRef.TextString = CondControlle
                                 Case "VANO"
                                     attRef.TextString = LPtoPoste1
+                                Case "CIRCUITO"
+                                    attRef.TextString = GetByHandle(hDPoste, "CIRCUITO")
+                                Case "KSP"
+                                    attRef.TextString = FindKsp(CondControlle, Tension.Equals("MT"))
+                                Case "KAP"
+                                    attRef.TextString = FindKap(CondControlle, Tension.Equals("MT"))
                                 Case "HCOTA"
                                     attRef.TextString = hDim1
                                 Case "HLINE"
@@ -1189,7 +1197,7 @@ Public Class Insertar
             Dim delhand1 As String = GetByEnt(PostBlock1, "DELHANDLES")
             UpdateAttByEnt(PostBlock1, delhand1 & "/" & hDPoste, "DELHANDLES")
             'Segmento de Vano
-            Dim PostLine2 As New Line(myMidP2, SP2)
+            Dim PostLine2 As New Line(myMidP2, pLine.EndPoint)
             PostLine2.SetDatabaseDefaults()
             PostLine2.ColorIndex = StrColor
             PostLine2.LineWeight = StrWidth
@@ -1198,6 +1206,7 @@ Public Class Insertar
             ' The second half runs from the middle pole to the old end pole.
             AddXdataPair(PostLine2, "HPPOSTE", PostBlock1.Handle.ToString(), trans, db, "POSTES_EXTREMOS")
             AddXdataPair(PostLine2, "HDPOSTE", hDPoste, trans, db, "POSTES_EXTREMOS")
+            AddXdataPair(PostLine2, "TENSION", Tension, trans, db, "POSTES_EXTREMOS")
             Dim HPostLine2 As String = PostLine2.Handle.ToString()
             Dim dimension2 As New AlignedDimension()
             dimension2.SetDatabaseDefaults()

@@ -69,10 +69,15 @@ Public Class CaidaTests
     <Fact>
     Public Sub CaidaMTColoreaCadaVanoPorSuCaida()
         Iniciar()
-        Escribir("AH", P(0, 0), "ACC", P(0, 0), P(7000, 0), P(7040, 0), "", "ASS", P(7040, 0), "ViewUnViewCaidaMT")
+        Escribir("AH", P(0, 0), "ACC", P(0, 0), P(7000, 0), P(7040, 0), "", "ASS", P(7040, 0),
+                 "ACC", P(7040, 0), P(7040, 30), P(7040, 60), "", "ACO", P(7040, 60), P(7045, 65), "")
+        ' SP through the ribbon button, back to the network, then MT.
+        Call New EasyNet.ToggleCommandHandlerSP().Execute(Nothing)
+        Escribir("ViewUnViewCaidaSP", "ViewUnViewCaidaMT")
         ' SED 100 kVA * 0.5 / (1.732 * 10000 V * 0.95) = 3.0387 A; KSP 0.268.
         Assert.Equal(5.700574, Valor(7000, 0, "CAIDASP"), 4) ' 7000 * 3.038686 * 0.268 / 1000
         Assert.Equal(0.032575, Valor(7040, 0, "CAIDASP"), 4) ' 40 m span
+        Assert.Equal(0.147545, Valor(7040, 60, "CAIDASP"), 4) ' BT, as SP left it: 2 * 30 * 1.515152 * 1.623 / 1000
         Assert.Equal(2, Poste(7000, 0).ColorIndex)
         Assert.Equal(2, Linea(7000, 0).ColorIndex)
         Assert.Equal(3, Poste(7040, 0).ColorIndex)

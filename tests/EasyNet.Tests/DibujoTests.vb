@@ -181,9 +181,10 @@ Public Class DibujoTests
         Dim m = Atributos(medio), f = Atributos(fin)
         Assert.Equal(P(11, 0), P(medio.Position.X, medio.Position.Y))
         Assert.DoesNotContain(Entidades(Of Entity)(), Function(e) e.Handle.ToString() = viejaLinea OrElse e.Handle.ToString() = viejaCota)
-        ' The halves run from the old line's ends (1,0 and 29,0) to the new support.
-        Assert.Equal("10", m("VANO"))
-        Assert.Equal("18", f("VANO"))
+        ' The halves are measured from the poles at 0,0 and 30,0 to the new support, which takes the MT constants.
+        Assert.Equal("11", m("VANO"))
+        Assert.Equal("19", f("VANO"))
+        Assert.Equal("0.268", m("KSP"))
         Assert.Equal(pd.Handle.ToString(), m("PREVHANDLE"))
         Assert.Equal(medio.Handle.ToString(), f("PREVHANDLE"))
         Assert.EndsWith("/" & fin.Handle.ToString(), m("DELHANDLES"))
@@ -192,8 +193,8 @@ Public Class DibujoTests
         Dim l2 = Entidades(Of Line)().Single(Function(l) l.Handle.ToString() = f("HLINE"))
         Assert.Equal({pd.Handle.ToString(), medio.Handle.ToString()}, {Xd(l1, "HPPOSTE"), Xd(l1, "HDPOSTE")})
         Assert.Equal({medio.Handle.ToString(), fin.Handle.ToString()}, {Xd(l2, "HPPOSTE"), Xd(l2, "HDPOSTE")})
-        Assert.All({l1, l2}, Sub(l) Assert.Equal(5, l.ColorIndex))
-        Assert.Equal(18, Entidades(Of AlignedDimension)().Single(Function(d) d.Handle.ToString() = f("HCOTA")).Measurement, 6)
+        Assert.All({l1, l2}, Sub(l) Assert.Equal({"5", "MT"}, {CStr(l.ColorIndex), Xd(l, "TENSION")}))
+        Assert.Equal({11.0, 19.0}, {m, f}.Select(Function(a) Entidades(Of AlignedDimension)().Single(Function(d) d.Handle.ToString() = a("HCOTA")).Measurement))
     End Sub
 
     <Fact>
@@ -201,8 +202,8 @@ Public Class DibujoTests
         Iniciar()
         Dim puntos = Enumerable.Range(1, 20).Select(Function(i) P(10 * i, 0))
         Escribir({"AH", P(0, 0), "ACC", P(0, 0)}.Concat(puntos).Concat({""}).ToArray())
-        ' The check runs before each pick: the 16th support is not drawn without a licence.
-        Assert.Equal(15, Bloques("MT_SOP").Count)
+        ' The check runs before each pick and passes at 15 supports: the 17th is not drawn without a licence.
+        Assert.Equal(16, Bloques("MT_SOP").Count)
     End Sub
 
     <Fact>
