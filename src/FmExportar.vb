@@ -109,27 +109,9 @@ Public Class FmExportar
                     ' Open the Block Table Record Model Space for Write
                     Dim btr As BlockTableRecord = _
                      tr.GetObject(bt(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
-                    ' Get Identificador
-                    For Each tIdSymbol In bt
-                        Dim tblRec As BlockTableRecord = _
-                            tr.GetObject(tIdSymbol, OpenMode.ForRead, False, True)
-                        ' The drawing ID is the default text of the "Identificador" attribute
-                        ' definition in the "DefaultValue" block. It stays "0" when that block or
-                        ' tag is absent. Every entity in that block is cast to
-                        ' AttributeDefinition.
-                        If tblRec.Name = "DefaultValue" Then
-                            For Each objId As ObjectId In tblRec
-                                Dim attDef As AttributeDefinition = _
-                                    tr.GetObject(objId, OpenMode.ForRead, False, True)
-                                ' Check if the tage is "Identifcador"
-                                If attDef.Tag = "Identificador" Then
-                                    num_poste = attDef.TextString
-                                    Exit For
-                                End If
-                            Next
-                            Exit For
-                        End If
-                    Next
+                    ' Get Identificador: the drawing ID is its MiAppConfig setting. It stays "0"
+                    ' when the setting is absent.
+                    num_poste = If(Funciones.LeerValorPorClave("Identificador", db), num_poste)
                     For Each entId As ObjectId In btr
                         ' Checking the class name before GetObject avoids opening entities that
                         ' are not block inserts.
@@ -298,24 +280,8 @@ Public Class FmExportar
                     ' Open the Block Table Record Model Space for Write
                     Dim btr As BlockTableRecord = _
                      tr.GetObject(bt(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
-                    ' Get Identificador
-                    For Each tIdSymbol In bt
-                        Dim tblRec As BlockTableRecord = _
-                            tr.GetObject(tIdSymbol, OpenMode.ForRead, False, True)
-                        ' Same drawing ID lookup as the BT branch: "0" when absent.
-                        If tblRec.Name = "DefaultValue" Then
-                            For Each objId As ObjectId In tblRec
-                                Dim attDef As AttributeDefinition = _
-                                    tr.GetObject(objId, OpenMode.ForRead, False, True)
-                                ' Check if the tage is "Identifcador"
-                                If attDef.Tag = "Identificador" Then
-                                    num_poste = attDef.TextString
-                                    Exit For
-                                End If
-                            Next
-                            Exit For
-                        End If
-                    Next
+                    ' Get Identificador: same drawing ID lookup as the BT branch, "0" when absent.
+                    num_poste = If(Funciones.LeerValorPorClave("Identificador", db), num_poste)
 
                     For Each entId As ObjectId In btr
                         If entId.ObjectClass.DxfName = "INSERT" Then

@@ -188,6 +188,7 @@ Class FrmEstructuras
                 ' for the new one.
                 Dim UpdateDeleteHandlesP As String = Replace(DeleteHandlesP, HandleBlock, NuevoBloque)
                 UpdateAttByHandle(PrevHandle, UpdateDeleteHandlesP, "DELHANDLES")
+                HandleBlock = NuevoBloque
             End If
             If SED <> True And ChkAutoArmado.Checked Then
                 ' Armado is recomputed both for this structure and for the one named in its

@@ -311,8 +311,8 @@ Partial Public Class FrmMonitoreo
         Dim CadenaFinal As String = ""
         Dim ValorP, ValorR, ValorA, ValorC, ValorPa, ValorL As Integer
 
-        ' Tab 0 holds the seven general weights, tabs 1, 3, 4 and 5 hold the sublists, and tab 6
-        ' is the summary. On any other tab nothing is saved.
+        ' Tab 0 holds the seven general weights, tabs 1 to 5 hold the sublists, and tab 6 is the
+        ' summary. On any other tab nothing is saved.
         Select Case TabControl1.SelectedIndex
 
             Case 3
@@ -338,6 +338,13 @@ Partial Public Class FrmMonitoreo
                 CadenaFinal = ValorP & " " & ValorR & " " & 100 - (ValorP + ValorR)
                 Funciones.ActualizarValorPorClave("AhpCoDsub", CadenaFinal) ''Actualizaremos los valores de los VectoresPropios
                 LblVal1.Text = ValorP : LblVal2.Text = ValorR : LblVal3.Text = (100 - (ValorP + ValorR)) : LblVal4.Text = (0)
+                TabControl1.SelectedIndex = 6
+
+            Case 2
+                ValorP = Val(Label141.Text)
+                CadenaFinal = ValorP & " " & 100 - ValorP
+                Funciones.ActualizarValorPorClave("AhpLsub", CadenaFinal) ''Actualizaremos los valores de los VectoresPropios
+                LblVal1.Text = ValorP : LblVal2.Text = (100 - ValorP)
                 TabControl1.SelectedIndex = 6
 
             Case 5

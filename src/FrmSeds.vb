@@ -79,6 +79,7 @@ Public Class FrmSeds
             TxtTensionP.Text = GetByHandle(HandleBlock, "TENSIONP")
             TxtTensionS.Text = GetByHandle(HandleBlock, "TENSIONS")
             TxtID.Text = HandleBlock
+            TextComent.Text = GetByHandle(HandleBlock, "COMENTARIO")
             acTrans.Commit()
         End Using
     End Sub

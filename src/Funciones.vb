@@ -280,11 +280,11 @@ Public Class Funciones
 
     ''' <summary>
     ''' Reads setting clave from its Xrecord in the MiAppConfig dictionary under the named-object
-    ''' dictionary. Only the first value of the Xrecord is returned. Returns Nothing when the
-    ''' dictionary, the key or any data is missing.
+    ''' dictionary of db (the active drawing when omitted). Only the first value of the Xrecord is
+    ''' returned. Returns Nothing when the dictionary, the key or any data is missing.
     ''' </summary>
-    Public Shared Function LeerValorPorClave(clave As String) As Object
-        Dim db As Database = Core.Application.DocumentManager.MdiActiveDocument.Database
+    Public Shared Function LeerValorPorClave(clave As String, Optional db As Database = Nothing) As Object
+        If db Is Nothing Then db = Core.Application.DocumentManager.MdiActiveDocument.Database
 
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Dim nod As DBDictionary = tr.GetObject(db.NamedObjectsDictionaryId, OpenMode.ForRead)

@@ -1175,7 +1175,7 @@ Public Class Herramientas
                         ' KML coordinates run longitude, latitude, altitude, so the first
                         ' coordinate returned by utm_gsm must be the longitude. The ",0" in
                         ' c3struct supplies the altitude.
-                        content = c5struct & armstring & s3 & c23struct & wgsPointInsert.Coordinate(0) & ", " & wgsPointInsert.Coordinate(1) & c3struct & commentarios & c4struct
+                        content = c5struct & armstring & s3 & c23struct & wgsPointInsert.Coordinate(0) & "," & wgsPointInsert.Coordinate(1) & c3struct & commentarios & c4struct
 
                         writer.Write(content)
                     End If
@@ -1229,7 +1229,7 @@ Public Class Herramientas
                         Dim c05struct As String = "</Placemark>" & vbCrLf
                         ' Each line becomes its own placemark with two points, start then end,
                         ' both at altitude 0.
-                        content = c5struct1 & "Red" & s3 & c07struct & wgsStartPoint.Coordinate(0) & ", " & wgsStartPoint.Coordinate(1) & ",0 " & wgsEndPoint.Coordinate(0) & ", " & wgsEndPoint.Coordinate(1) & c06struct & c05struct
+                        content = c5struct1 & "Red" & s3 & c07struct & wgsStartPoint.Coordinate(0) & "," & wgsStartPoint.Coordinate(1) & ",0 " & wgsEndPoint.Coordinate(0) & "," & wgsEndPoint.Coordinate(1) & c06struct & c05struct
 
                         writer.Write(content)
 

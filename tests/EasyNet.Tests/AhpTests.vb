@@ -17,11 +17,18 @@ Public Class AhpTests
                                               f.TrkbarAHP.Value = 101
                                               Disparar(f.TrkbarAHP, "OnScroll")
                                               f.Button3.PerformClick()
+                                              f.TabControl1.SelectedIndex = 2
+                                              Disparar(f.Label201, "OnClick")
+                                              f.TrackBarAhpL.Value = 101
+                                              Disparar(f.TrackBarAhpL, "OnScroll")
+                                              f.Button3.PerformClick()
                                               f.Button2.PerformClick()
                                           End Sub)
         Escribir("AHP")
         ' A vale 3 veces B, el resto 1: pesos 17.22 12.54 y 14.05 (cinco), redondeados; el último completa 100
         Assert.Equal("17 13 14 14 14 14 14", EasyNet.Funciones.LeerValorPorClave("AhpGeneral"))
+        ' Alumbrado: Pastoral vale 3 veces Luminaria, 75 / 25
+        Assert.Equal("75 25", EasyNet.Funciones.LeerValorPorClave("AhpLsub"))
     End Sub
 
     <Fact>

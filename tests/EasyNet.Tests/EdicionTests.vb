@@ -48,6 +48,8 @@ Public Class EdicionTests
         Assert.Equal({cimentacion, conductor, "2", "Esquina", EasyNet.Insertar.FindKsp(conductor, False)},
                      {a("CIMENTACION"), a("TCONDUCTOR"), a("POSTE_CANT"), a("COMENTARIO"), a("KSP")})
         Assert.Equal("\X" & conductor, PorHandle(Of AlignedDimension)(a("HCOTA")).Suffix)
+        ' AutoArmado con los enlaces del soporte nuevo: el conductor cambia en él, E2 en él y en su anterior.
+        Assert.Equal({"E2", "E2"}, {a("ARMADOP"), Atributos(En("BT_SOP", 0, -30))("ARMADOP")})
     End Sub
 
     <Fact>
@@ -57,15 +59,16 @@ Public Class EdicionTests
         Escribir("ACD", P(0, -30), P(0, -20), "ALU", P(60, -30), P(70, -30), "", "ACO", P(30, -30), P(30, -40), "",
                  "ATP", P(30, -30), P(35, -25))
         Dim kva = ""
+        EasyNet.Funciones.UpdateAttByHandle(En("MT_SED", 0, 0).Handle.ToString(), "SED1", "COMENTARIO")
         AlAbrir(Of EasyNet.FrmSeds)(Sub(f)
                                          f.CboSubestaciones.SelectedIndex = f.CboSubestaciones.Items.Count - 1
                                          kva = f.TxtPotenciaA.Text
-                                         f.TextComent.Text = "SED 1"
                                          f.Aceptar.PerformClick()
                                      End Sub)
         Escribir("EDD", P(0, 0))
         Dim sed = Atributos(En("MT_SED", 0, 0))
-        Assert.Equal({kva, "SED 1"}, {sed("KVA"), sed("COMENTARIO")})
+        ' El comentario que el usuario no tocó se conserva.
+        Assert.Equal({kva, "SED1"}, {sed("KVA"), sed("COMENTARIO")})
 
         AlAbrir(Of EasyNet.FrmAcometidas2)(Sub(f)
                                                 f.CboAcoBlocks.Text = "BT_ACO_L_SM"

@@ -93,14 +93,17 @@ Public Class ReportesTests
                 Dim filas = hoja.RowsUsed().Skip(1).ToList()
                 Dim estructuras = If(bt, Bloques("MT_SED").Concat(Bloques("BT_SOP")), Bloques("MT_PD").Concat(Bloques("MT_SOP"))).ToList()
                 Assert.Equal(estructuras.Select(Function(b) b.Handle.ToString()), filas.Select(Function(r) r.Cell(4).GetString()))
-                Assert.All(filas, Sub(r) Assert.Equal("red1.dwg", r.Cell(2).GetString()))
-                Dim ultimo = filas.Last()
+                ' ID: el Identificador del dibujo (1, como lo deja la configuración por defecto).
+                Assert.All(filas, Sub(r) Assert.Equal({"1", "red1.dwg"}, {r.Cell(1).GetString(), r.Cell(2).GetString()}))
+                Dim ultimo = filas.Last(), sed = Atributos(Bloques("MT_SED")(0))
                 If bt Then
                     ' ARMADOP sin "+" se parte en ARMADOP y "-" (ARMADOA); VANO sigue en su columna.
                     Assert.Equal({Atributos(estructuras.Last())("ARMADOP"), "-", "30"}, {7, 8, 11}.Select(Function(c) ultimo.Cell(c).GetString()))
+                    ' La fila de la SED: SED y TCOND bajo sus cabeceras.
+                    Assert.Equal({sed("SED"), sed("TCONDUCTOR")}, {9, 10}.Select(Function(c) filas(0).Cell(c).GetString()))
                 Else
-                    ' El SED del poste MT lleva el handle de la SED; la hoja muestra el SED de esta.
-                    Assert.Equal(Atributos(Bloques("MT_SED")(0))("SED"), ultimo.Cell(8).GetString())
+                    ' El SED del poste MT lleva el handle de la SED; la hoja muestra el SED de esta, y TCOND y VANO siguen.
+                    Assert.Equal({sed("SED"), Atributos(estructuras.Last())("TCONDUCTOR"), "40"}, {9, 10, 11}.Select(Function(c) ultimo.Cell(c).GetString()))
                 End If
             End Using
         Next
@@ -121,7 +124,8 @@ Public Class ReportesTests
         End Try
         Dim kml = XDocument.Parse(File.ReadAllText(Path.Combine(dir, "C:\googlearth.kml")))
         Dim ns As XNamespace = "http://earth.google.com/kml/2.1"
-        Dim coordenadas = Function(tipo As String) kml.Descendants(ns + tipo).Select(Function(x) Regex.Matches(x.Element(ns + "coordinates").Value, "-?[\d.]+").Cast(Of Match)().Select(Function(m) CDbl(m.Value)).ToArray()).ToList()
+        ' Como lee un lector de KML: tuplas "lon,lat,alt" separadas por espacios.
+        Dim coordenadas = Function(tipo As String) kml.Descendants(ns + tipo).Select(Function(x) x.Element(ns + "coordinates").Value.Split(" "c).SelectMany(Function(t) t.Split(","c)).Select(Function(v) CDbl(v)).ToArray()).ToList()
         ' La SED en UTM 280040 E, 8660000 N, zona 18 sur: 77.021064° O, 12.114235° S.
         Dim puntos = coordenadas("Point")
         Assert.Equal(4, puntos.Count)
