@@ -40,7 +40,7 @@ Namespace Autodesk.AutoCAD.EditorInput
         End Sub
 
         ''' <summary>Prints the prompt and returns the next input line, or Nothing for an empty line or the end.</summary>
-        Private Function Ask(prompt As String) As String
+        Friend Shared Function Ask(prompt As String) As String
             Console.Write(prompt)
             Dim l = Program.Input.ReadLine()
             If Program.Input IsNot Console.In OrElse Console.IsInputRedirected Then Console.WriteLine(l)

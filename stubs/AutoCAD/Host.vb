@@ -107,12 +107,9 @@ Namespace Autodesk.AutoCAD.Host
             Loop
         End Sub
 
-        ''' <summary>Prints the prompt and returns the next input line ("" at the end of input).</summary>
+        ''' <summary>The editor's prompt: the next input line, trimmed ("" for an empty line or the end of input).</summary>
         Private Function Leer(prompt As String) As String
-            Console.Write(prompt)
-            Dim l = Input.ReadLine()
-            If Input IsNot Console.In OrElse Console.IsInputRedirected Then Console.WriteLine(l)
-            Return If(l, "").Trim()
+            Return If(EditorInput.Editor.Ask(prompt), "").Trim()
         End Function
 
         ''' <summary>Prompts for the system variable's new value; an empty line keeps it. False when there is no such variable.</summary>
