@@ -28,6 +28,7 @@ Public Class ADO
         Dim l As Integer
 
         con.Open()
+        Try
         cmdArmadosBT = New OleDbCommand("Select * From [ARMADOS$] where TIPOV='BT'", con)
         rdrArmadosBT = cmdArmadosBT.ExecuteReader
         l = 0
@@ -105,9 +106,11 @@ Public Class ADO
             l += 1
         End While
         rdrSubestaciones.Close()
+        Finally
+            con.Close()
+        End Try
 
         ' This message is written only after all six sheets have loaded without an exception.
-        con.Close()
         Dim doc As Autodesk.AutoCAD.ApplicationServices.DocumentCollection = Autodesk.AutoCAD.ApplicationServices.Core.Application.DocumentManager
         doc.MdiActiveDocument.Editor.WriteMessage("Esta Conectado a la Base de Datos")
 
