@@ -19,6 +19,9 @@ Public Class BlockJig
         Dim jigOpts As New JigPromptPointOptions(vbLf & "Precise el punto de inserción:")
         jigOpts.UserInputControls = UserInputControls.Accept3dCoordinates Or UserInputControls.NoNegativeResponseAccepted Or UserInputControls.NoZeroResponseAccepted
         Dim res As PromptPointResult = prompts.AcquirePoint(jigOpts)
+        If res.Status <> PromptStatus.OK Then
+            Return SamplerStatus.Cancel
+        End If
 
         ' Returning NoChange when the point has not moved skips Update and the redraw for that
         ' sample.
