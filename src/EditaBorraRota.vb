@@ -301,6 +301,8 @@ Public Class EditaBorraRota
 
         If per.Status <> PromptStatus.OK Then Return
         peo = New PromptEntityOptions(vbCrLf & "Designe otra estrucutra: ")
+        peo.SetRejectMessage(vbLf & "La entidad designada no es un bloque")
+        peo.AddAllowedClass(GetType(BlockReference), True)
         Dim per1 As PromptEntityResult = ed.GetEntity(peo)
         If per1.Status <> PromptStatus.OK Then Return
         Dim db As Database = doc.Database

@@ -159,6 +159,9 @@ Public Class EdicionTests
         Dim b = Bloques("BT_SOP")(1)
         Assert.Equal(0, b.Position.DistanceTo(New Point3d(30, -30, 0)), 3)
         Assert.Equal(30, CDbl(Atributos(b)("VANO")), 3)
+        ' Designada junto al vano, la segunda estructura es el soporte más cercano, no la línea.
+        Escribir("MOO", P(30, -30), P(30, -36), "ALI", P(60, -30), P(2, -30))
+        Assert.Equal(0, Bloques("BT_SOP")(1).Position.DistanceTo(New Point3d(30, -30, 0)), 3)
     End Sub
 
     <Fact>
