@@ -32,15 +32,14 @@ Public Class FrmAl
 
                 CboTipoAP.Text = BloqueSelecionado.Name
 
+                TxtAP.Text = GetByHandle(HandleBlock, "POTENCIA")
+
             Catch ex As Exception
                 Dim dbx As DocumentCollection = Core.Application.DocumentManager
-                dbx.MdiActiveDocument.Editor.WriteMessage("No estas conectado")
+                dbx.MdiActiveDocument.Editor.WriteMessage("No estas conectado" & vbCrLf & ex.Message)
 
                 TxtAP.Text = LeerValorPorClave("PWAP")
             End Try
-
-            ' Runs after the Try, so it replaces any power value the Catch set.
-            TxtAP.Text = GetByHandle(HandleBlock, "POTENCIA")
 
             ''FASES
             ObtnAPFase1F.Checked = True
@@ -71,7 +70,7 @@ Public Class FrmAl
 
             ' Swap the block before writing attributes, so the writes below target the new
             ' reference's handle.
-            If CboTipoAP.Text <> ObtenerNombreBloquePorHandle(HandleBlock) Then
+            If CboTipoAP.Text <> "" AndAlso CboTipoAP.Text <> ObtenerNombreBloquePorHandle(HandleBlock) Then
                 NewBlockHandle = BlockReferenceReplace(HandleBlock, CboTipoAP.Text)
                 HandleBlock = NewBlockHandle
             End If
