@@ -32,8 +32,10 @@ Public Class FrmBuscar
                     Application.ShowAlertDialog("No es Entidad de EasyNet")
                 End If
 
+            Catch ex As InvalidCastException
+                Application.ShowAlertDialog("No es Entidad de EasyNet")
             Catch ex As Exception
-                Application.ShowAlertDialog("Objeto no Existe")
+                Application.ShowAlertDialog("Objeto no Existe" & vbCrLf & ex.Message)
 
             End Try
 
