@@ -11,6 +11,7 @@ Public Class FrmConductores
     End Sub
 
     Private Sub CboConductores_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboConductores.TextChanged
+        If CboConductores.SelectedIndex < 0 Then Exit Sub
         HandleBlock = CboConductores.Text + " " + CboConductores.SelectedIndex.ToString
         Me.Close()
     End Sub

@@ -169,9 +169,13 @@ Public Class EdicionTests
         Red()
         Escribir("-LAYER", "U", "Redes_Secundarias", "")
         Dim nombre = ""
+        ' Una letra escrita en la lista no cierra el diálogo; luego se elige el último conductor.
         AlAbrir(Of EasyNet.FrmConductores)(Sub(f)
-                                                f.CboConductores.SelectedIndex = f.CboConductores.Items.Count - 1
-                                                nombre = f.CboConductores.Text
+                                                f.CboConductores.Text = "N"
+                                                AlAbrir(Of EasyNet.FrmConductores)(Sub(g)
+                                                                                        g.CboConductores.SelectedIndex = g.CboConductores.Items.Count - 1
+                                                                                        nombre = g.CboConductores.Text
+                                                                                    End Sub)
                                             End Sub)
         Escribir("EDC", P(30, -30))
         Dim k = EasyNet.MxCablesBT.GetUpperBound(1)
