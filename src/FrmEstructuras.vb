@@ -186,7 +186,11 @@ Class FrmEstructuras
                 Dim DeleteHandlesP As String = Funciones.GetByHandle(PrevHandle, "DELHANDLES")
                 ' Inside the previous structure's DELHANDLES list, the old handle text is swapped
                 ' for the new one.
-                Dim UpdateDeleteHandlesP As String = Replace(DeleteHandlesP, HandleBlock, NuevoBloque)
+                Dim PartesDeleteP As String() = Split(DeleteHandlesP, "/")
+                For k As Integer = 0 To PartesDeleteP.Length - 1
+                    If PartesDeleteP(k) = HandleBlock Then PartesDeleteP(k) = NuevoBloque
+                Next
+                Dim UpdateDeleteHandlesP As String = Join(PartesDeleteP, "/")
                 UpdateAttByHandle(PrevHandle, UpdateDeleteHandlesP, "DELHANDLES")
                 HandleBlock = NuevoBloque
             End If
