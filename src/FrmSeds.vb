@@ -157,7 +157,7 @@ Public Class FrmSeds
     End Sub
     ''' <summary>
     ''' Takes the leading digits and dots of the first "-" part. Example: "25 KVA - x - 22.9 KV"
-    ''' gives 25, and empty or unparsable text gives 0. TryParse uses the current culture.
+    ''' gives 25, and empty or unparsable text gives 0. TryParse uses the invariant culture.
     ''' </summary>
     Public Function ExtraerPotenciaNumerica(cadena As String) As Double
         If String.IsNullOrWhiteSpace(cadena) Then Return 0
@@ -172,7 +172,7 @@ Public Class FrmSeds
 
         ' Intentar convertir
         Dim resultado As Double
-        If Double.TryParse(potenciaFiltrada, resultado) Then
+        If Double.TryParse(potenciaFiltrada, NumberStyles.Float, CultureInfo.InvariantCulture, resultado) Then
             Return resultado
         End If
 
@@ -193,7 +193,7 @@ Public Class FrmSeds
 
         ' Intentar convertir
         Dim resultado As Double
-        If Double.TryParse(voltajeFiltrado, resultado) Then
+        If Double.TryParse(voltajeFiltrado, NumberStyles.Float, CultureInfo.InvariantCulture, resultado) Then
             Return resultado
         End If
 

@@ -56,10 +56,14 @@ Public Class EdicionTests
                                          kva = f.TxtPotenciaA.Text
                                          f.Aceptar.PerformClick()
                                      End Sub)
+        ' Con coma decimal, los "22.9kV" del catálogo siguen siendo 22,9.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         Escribir("EDD", P(0, 0))
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
         Dim sed = Atributos(En("MT_SED", 0, 0))
         ' El comentario que el usuario no tocó se conserva.
-        Assert.Equal({kva, "SED1"}, {sed("KVA"), sed("COMENTARIO")})
+        Assert.Equal({kva, "SED1", "22,9"}, {sed("KVA"), sed("COMENTARIO"), sed("TENSIONP")})
 
         AlAbrir(Of EasyNet.FrmAcometidas2)(Sub(f)
                                                 f.CboAcoBlocks.Text = "BT_ACO_L_SM"
