@@ -42,7 +42,7 @@ Public Class Ribbon
             ADO.Retrieve_Records(PathMDB)
         Else
             'File does not exist
-            objDocs.MdiActiveDocument.Editor.WriteMessage("File " + PathMDB + " does not existe.")
+            objDocs.MdiActiveDocument?.Editor.WriteMessage("File " + PathMDB + " does not existe.")
         End If
 
         ' The login refresh waits for the first idle moment, so a network call does not hold up
@@ -135,10 +135,14 @@ Public Class Ribbon
             Dim ctrl As System.Windows.Forms.Control =
             System.Windows.Forms.Control.FromHandle(hwnd)
 
-            ' If no control matches the handle, or the caller is already on the UI thread, the
-            ' ribbon is built directly.
+            ' If no control matches the handle, the call is posted through the ribbon's dispatcher.
+            ' If the caller is already on the UI thread, the ribbon is built directly.
             If ctrl IsNot Nothing AndAlso ctrl.InvokeRequired Then
                 ctrl.BeginInvoke(
+                New System.Action(Sub() CreateRibbon()))
+            ElseIf ctrl Is Nothing AndAlso ComponentManager.Ribbon IsNot Nothing AndAlso
+                Not ComponentManager.Ribbon.Dispatcher.CheckAccess() Then
+                ComponentManager.Ribbon.Dispatcher.BeginInvoke(
                 New System.Action(Sub() CreateRibbon()))
             Else
                 CreateRibbon()

@@ -9,6 +9,7 @@ Namespace Autodesk.Windows
     End Class
     Public Class RibbonControl
         Public ReadOnly Property Tabs As New ObservableCollection(Of RibbonTab)
+        Public ReadOnly Property Dispatcher As Object
     End Class
     Public Class RibbonTab
         Public Property Title As String
