@@ -44,7 +44,7 @@ Friend Class FrmAcometidas2
 
             Catch ex As Exception
                 Dim doc As DocumentCollection = AcadApp.DocumentManager
-                doc.MdiActiveDocument.Editor.WriteMessage("No estas conectado")
+                doc.MdiActiveDocument.Editor.WriteMessage("No estas conectado" & vbCrLf & ex.Message)
                 CboAcoBlocks.Text = br.Name
             End Try
 

@@ -29,7 +29,7 @@ Public Class FrmRet
                 CboTipoRet.Text = blkRef.Name
             Catch ex As System.Exception
                 Dim docCollection As Autodesk.AutoCAD.ApplicationServices.DocumentCollection = Autodesk.AutoCAD.ApplicationServices.Core.Application.DocumentManager
-                docCollection.MdiActiveDocument.Editor.WriteMessage("No estas conectado")
+                docCollection.MdiActiveDocument.Editor.WriteMessage("No estas conectado" & vbCrLf & ex.Message)
             End Try
             ' The block is only opened for read, so committing after a caught error changes
             ' nothing in the drawing.
@@ -42,7 +42,7 @@ Public Class FrmRet
         Dim db As Autodesk.AutoCAD.DatabaseServices.Database = doc.Database
 
         'Cambiar Cod. Poste
-        If CboTipoRet.Text <> Funciones.ObtenerNombreBloquePorHandle(HandleBlock) Then
+        If CboTipoRet.Text <> "" AndAlso CboTipoRet.Text <> Funciones.ObtenerNombreBloquePorHandle(HandleBlock) Then
             Dim newb As Object = Funciones.BlockReferenceReplace(HandleBlock, CboTipoRet.Text)
         End If
 
