@@ -1338,7 +1338,9 @@ Public Class Funciones
 
             Next
 
-            UpdateAttByHandle(var_handlevanoant, Replace(AdjHandlePrev, "/" & BloqueEstructura.Handle.ToString(), Mid(AdjHandlePost, 2, AdjHandlePost.Length - 1), 1, -1), "DELHANDLES")
+            ' Both ends get a "/" so that only a whole entry matches, not one that contains the handle.
+            Dim UpdateAdjHandlePrev As String = Replace(AdjHandlePrev & "/", "/" & BloqueEstructura.Handle.ToString() & "/", Mid(AdjHandlePost, 2, AdjHandlePost.Length - 1) & "/", 1, -1)
+            UpdateAttByHandle(var_handlevanoant, Left(UpdateAdjHandlePrev, UpdateAdjHandlePrev.Length - 1), "DELHANDLES")
 
             ' The support is erased last because its Handle and attributes are read right up to
             ' the DELHANDLES rewrite above.
