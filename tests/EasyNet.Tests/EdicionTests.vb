@@ -56,10 +56,14 @@ Public Class EdicionTests
                                          kva = f.TxtPotenciaA.Text
                                          f.Aceptar.PerformClick()
                                      End Sub)
+        ' Con coma decimal, los "22.9kV" del catálogo siguen siendo 22,9.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         Escribir("EDD", P(0, 0))
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
         Dim sed = Atributos(En("MT_SED", 0, 0))
         ' El comentario que el usuario no tocó se conserva.
-        Assert.Equal({kva, "SED1"}, {sed("KVA"), sed("COMENTARIO")})
+        Assert.Equal({kva, "SED1", "22,9"}, {sed("KVA"), sed("COMENTARIO"), sed("TENSIONP")})
 
         AlAbrir(Of EasyNet.FrmAcometidas2)(Sub(f)
                                                 f.CboAcoBlocks.Text = "BT_ACO_L_SM"
@@ -159,6 +163,9 @@ Public Class EdicionTests
         Dim b = Bloques("BT_SOP")(1)
         Assert.Equal(0, b.Position.DistanceTo(New Point3d(30, -30, 0)), 3)
         Assert.Equal(30, CDbl(Atributos(b)("VANO")), 3)
+        ' Designada junto al vano, la segunda estructura es el soporte más cercano, no la línea.
+        Escribir("MOO", P(30, -30), P(30, -36), "ALI", P(60, -30), P(2, -30))
+        Assert.Equal(0, Bloques("BT_SOP")(1).Position.DistanceTo(New Point3d(30, -30, 0)), 3)
     End Sub
 
     <Fact>
@@ -166,9 +173,13 @@ Public Class EdicionTests
         Red()
         Escribir("-LAYER", "U", "Redes_Secundarias", "")
         Dim nombre = ""
+        ' Una letra escrita en la lista no cierra el diálogo; luego se elige el último conductor.
         AlAbrir(Of EasyNet.FrmConductores)(Sub(f)
-                                                f.CboConductores.SelectedIndex = f.CboConductores.Items.Count - 1
-                                                nombre = f.CboConductores.Text
+                                                f.CboConductores.Text = "N"
+                                                AlAbrir(Of EasyNet.FrmConductores)(Sub(g)
+                                                                                        g.CboConductores.SelectedIndex = g.CboConductores.Items.Count - 1
+                                                                                        nombre = g.CboConductores.Text
+                                                                                    End Sub)
                                             End Sub)
         Escribir("EDC", P(30, -30))
         Dim k = EasyNet.MxCablesBT.GetUpperBound(1)
