@@ -7,7 +7,7 @@ Public Class FrmRet
     Dim CurrTipoRet As String
     Dim StrAvfis As String
 
-    Private Sub FrmAl_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmRet_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim doc As Autodesk.AutoCAD.ApplicationServices.Document = Autodesk.AutoCAD.ApplicationServices.Core.Application.DocumentManager.MdiActiveDocument
         Dim db As Autodesk.AutoCAD.DatabaseServices.Database = doc.Database
 
