@@ -31,11 +31,11 @@ Class FrmEstructuras
                     TipoBloque = "MT_PD"
                 End If
 
-                Dim Falsos As List(Of String) = Funciones.ObtenerNombresBloques(TipoBloque)
+                Dim NombresBloques As List(Of String) = Funciones.ObtenerNombresBloques(TipoBloque)
 
                 CboSoportes.Items.Clear()
 
-                For Each acadBlock As String In Falsos
+                For Each acadBlock As String In NombresBloques
                     CboSoportes.Items.Add(acadBlock)
                 Next
                 Dim MxCimentacionCombo As Object(,)

@@ -376,9 +376,8 @@ Public Class Funciones
     ''' </summary>
     Public Overloads Shared Function utm_gsm(ByVal utm As Point3d) As Point3d
         ' A missing Zhuso comes back as Nothing, which CInt turns into 0.
-        Dim Petroleo = LeerValorPorClave("Zhuso")
-        Dim zcc As Integer = CInt(Petroleo)
-        Dim hence As String = CStr(LeerValorPorClave("Hemis"))
+        Dim zcc As Integer = CInt(LeerValorPorClave("Zhuso"))
+        Dim Hemisferio As String = CStr(LeerValorPorClave("Hemis"))
 
         ' a and b are the WGS84 semi-major and semi-minor axes. e is the second eccentricity, and
         ' c = a²/b is the polar radius of curvature.
@@ -393,7 +392,7 @@ Public Class Funciones
         utm = New Point3d(utm.X - 500000, utm.Y, utm.Z)
         ' The 500 000 m false easting has just been removed. Only the exact text "SUR" also
         ' removes the 10 000 000 m false northing; any other Hemis value is taken as north.
-        If hence = "SUR" Then
+        If Hemisferio = "SUR" Then
             utm = New Point3d(utm.X, utm.Y - 10000000, utm.Z)
         End If
         ' This is the central meridian of the zone in degrees; zone 18 gives 6·18 − 183 = −75.
