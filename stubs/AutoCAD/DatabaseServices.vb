@@ -92,35 +92,35 @@ Namespace Autodesk.AutoCAD.DatabaseServices
 
     Public Class ResultBuffer
         Implements IDisposable
-        Friend ReadOnly L As New List(Of TypedValue)
+        Friend ReadOnly Values As New List(Of TypedValue)
         Public Sub New(ParamArray values As TypedValue())
-            L.AddRange(values)
+            Me.Values.AddRange(values)
         End Sub
         Public Sub Add(v As TypedValue)
-            L.Add(v)
+            Values.Add(v)
         End Sub
         Public Function AsArray() As TypedValue()
-            Return L.ToArray()
+            Return Values.ToArray()
         End Function
         Public Function GetEnumerator() As ResultBufferEnumerator
-            Return New ResultBufferEnumerator(L)
+            Return New ResultBufferEnumerator(Values)
         End Function
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
     Public Class ResultBufferEnumerator
-        Private ReadOnly L As List(Of TypedValue)
+        Private ReadOnly Values As List(Of TypedValue)
         Private i As Integer = -1
-        Friend Sub New(l As List(Of TypedValue))
-            Me.L = l
+        Friend Sub New(values As List(Of TypedValue))
+            Me.Values = values
         End Sub
         Public Function MoveNext() As Boolean
             i += 1
-            Return i < L.Count
+            Return i < Values.Count
         End Function
         Public ReadOnly Property Current As TypedValue
             Get
-                Return L(i)
+                Return Values(i)
             End Get
         End Property
     End Class
@@ -167,7 +167,7 @@ Namespace Autodesk.AutoCAD.DatabaseServices
                 Return If(XD.Count = 0, Nothing, New ResultBuffer(XD.ToArray()))
             End Get
             Set(value As ResultBuffer)
-                For Each g In Groups(value.L)
+                For Each g In Groups(value.Values)
                     Dim old = Groups(XD).FirstOrDefault(Function(o) o(0).Value.Equals(g(0).Value))
                     If old IsNot Nothing Then XD.RemoveRange(XD.IndexOf(old(0)), old.Count)
                     If g.Count > 1 Then XD.AddRange(g)
@@ -181,7 +181,7 @@ Namespace Autodesk.AutoCAD.DatabaseServices
         Private Shared Function Groups(l As List(Of TypedValue)) As List(Of List(Of TypedValue))
             Dim r As New List(Of List(Of TypedValue))
             For Each v In l
-                If v.TypeCode = 1001 Then r.Add(New List(Of TypedValue))
+                If v.TypeCode = DxfCode.ExtendedDataRegAppName Then r.Add(New List(Of TypedValue))
                 If r.Count > 0 Then r(r.Count - 1).Add(v)
             Next
             Return r
@@ -498,7 +498,7 @@ Namespace Autodesk.AutoCAD.DatabaseServices
         End Property
         Public ReadOnly Property IsLayout As Boolean
             Get
-                Return Name.StartsWith("*Model_Space", StringComparison.OrdinalIgnoreCase) OrElse Name.StartsWith("*Paper_Space", StringComparison.OrdinalIgnoreCase)
+                Return Name.StartsWith(ModelSpace, StringComparison.OrdinalIgnoreCase) OrElse Name.StartsWith("*Paper_Space", StringComparison.OrdinalIgnoreCase)
             End Get
         End Property
         Public ReadOnly Property IsAnonymous As Boolean
@@ -594,7 +594,7 @@ Namespace Autodesk.AutoCAD.DatabaseServices
                 Return New ResultBuffer(D.ToArray())
             End Get
             Set(value As ResultBuffer)
-                D = New List(Of TypedValue)(value.L)
+                D = New List(Of TypedValue)(value.Values)
             End Set
         End Property
     End Class

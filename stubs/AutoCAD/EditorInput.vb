@@ -234,9 +234,9 @@ Namespace Autodesk.AutoCAD.EditorInput
         End Function
         Private Shared Function ValueOf(code As Integer, e As Entity) As String
             Select Case code
-                Case 0 : Return e.DxfName
-                Case 2 : Return TryCast(e, BlockReference)?.Name
-                Case 8 : Return e.Layer
+                Case DxfCode.Start : Return e.DxfName
+                Case DxfCode.BlockName : Return TryCast(e, BlockReference)?.Name
+                Case DxfCode.LayerName : Return e.Layer
             End Select
             Return Nothing
         End Function
