@@ -76,8 +76,7 @@ Namespace Autodesk.AutoCAD.ApplicationServices
                 Return Vars(name)
             End Function
             Public Shared Sub SetSystemVariable(name As String, value As Object)
-                Dim old = GetSystemVariable(name)
-                Vars(name) = Convert.ChangeType(value, old.GetType())
+                Vars(name) = Convert.ChangeType(value, GetSystemVariable(name).GetType())
                 RaiseEvent SystemVariableChanged(Nothing, New SystemVariableChangedEventArgs(name.ToUpperInvariant()))
             End Sub
             Public Shared Sub ShowAlertDialog(message As String)

@@ -195,8 +195,7 @@ Public Class EdicionTests
     Public Sub EditxdataCambiaUnValorQueListarXDataLineaMuestra()
         Red()
         Escribir("-LAYER", "U", "Redes_Secundarias", "", "EDITXDATA", P(15, -30), "POSTES_EXTREMOS", "TENSION", "MT")
-        Dim salida = Escribir("ListarXDataLinea", P(15, -30))
-        Assert.Contains("Código 1000: TENSION" & vbLf & "  Código 1000: MT", salida)
+        Assert.Contains("Código 1000: TENSION" & vbLf & "  Código 1000: MT", Escribir("ListarXDataLinea", P(15, -30)))
     End Sub
 
     <Fact>
