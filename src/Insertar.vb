@@ -150,13 +150,13 @@ Public Class Insertar
             ' The fourth argument opens the block even on a locked layer, matching
             ' AllowObjectOnLockedLayer on the prompt.
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD"}
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD"}
             ' MT_SOP and MT_PD start a medium-voltage run. MT_SED and BT_SOP, which are also
             ' accepted below, start a low-voltage run with the BT defaults, layer and colour.
-            TypeOfPost1 = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            TypeOfPost1 = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
-            Dim prefixesMT() As String = {"MT_SED", "MT_SOP", "MT_PD", "BT_SOP"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"MT_SED", "MT_SOP", "MT_PD", "BT_SOP"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 Poste1Type = Poste1.Name.StartsWith("MT_SED", StringComparison.OrdinalIgnoreCase)
                 Circ = GetByEnt(Poste1, "CIRCUITO")
                 ' A run leaving a substation takes the number after the one stored on it. A run
@@ -348,11 +348,11 @@ Public Class Insertar
         Dim HPoste1 As String
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
-            Poste1Type = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
+            Poste1Type = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
-            Dim prefixesMT() As String = {"MT_SED", "MT_SOP", "MT_PD"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"MT_SED", "MT_SOP", "MT_PD"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 HPoste1 = Poste1.Handle.ToString()
             Else
                 Exit Sub
@@ -466,11 +466,11 @@ Public Class Insertar
         Dim HPoste1 As String
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
-            Poste1Type = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
+            Poste1Type = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
-            Dim prefixesMT() As String = {"MT_SED", "MT_SOP", "BT_SOP", "MT_PD"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"MT_SED", "MT_SOP", "BT_SOP", "MT_PD"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 HPoste1 = Poste1.Handle.ToString()
             Else
                 Exit Sub
@@ -549,11 +549,11 @@ Public Class Insertar
         Dim HPoste1 As String
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
-            Poste1Type = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
+            Poste1Type = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
-            Dim prefixesMT() As String = {"BT_SOP"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"BT_SOP"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 HPoste1 = Poste1.Handle.ToString()
             Else
                 Exit Sub
@@ -633,13 +633,13 @@ Public Class Insertar
         Dim HPoste1 As String
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
-            Poste1Type = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
+            Poste1Type = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
             ' Luminaires attach to BT_SOP poles or to substations. A substation also matches the
             ' MT list, so its luminaires go on Redes_Primarias.
-            Dim prefixesMT() As String = {"MT_SED", "BT_SOP"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"MT_SED", "BT_SOP"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 HPoste1 = Poste1.Handle.ToString()
             Else
                 Exit Sub
@@ -738,13 +738,13 @@ Public Class Insertar
         Dim HPoste1 As String
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
-            Poste1Type = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
+            Poste1Type = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
             ' Drops start only from BT_SOP poles, so Poste1Type is False and the layer is
             ' Redes_Secundarias.
-            Dim prefixesMT() As String = {"BT_SOP"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"BT_SOP"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 HPoste1 = Poste1.Handle.ToString()
             Else
                 Exit Sub
@@ -949,11 +949,11 @@ Public Class Insertar
         Dim HPoste1 As String
         Using tr As Transaction = db.TransactionManager.StartTransaction()
             Poste1 = tr.GetObject(seloptSelPoste.ObjectId, OpenMode.ForRead, False, True)
-            Dim prefixesBT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
-            Poste1Type = prefixesBT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            Dim prefixesMT() As String = {"MT_SOP", "MT_PD", "MT_SED"}
+            Poste1Type = prefixesMT.Any(Function(prefix) Poste1.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             DirectionP1 = Poste1.Position
-            Dim prefixesMT() As String = {"MT_SED", "MT_SOP", "MT_PD", "BT_SOP"}
-            If prefixesMT.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
+            Dim prefixesPoste() As String = {"MT_SED", "MT_SOP", "MT_PD", "BT_SOP"}
+            If prefixesPoste.Any(Function(p) Poste1.Name.StartsWith(p, StringComparison.OrdinalIgnoreCase)) Then
                 HPoste1 = Poste1.Handle.ToString()
             Else
                 Exit Sub
