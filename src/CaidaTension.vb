@@ -406,8 +406,8 @@ Public Class CaidaTension
                 If Bt Is Nothing Then Continue For
 
                 'Verificar tensiones
-                Dim Vl1 As Double
-                Dim Vl3 As Double
+                Dim V3f As Double
+                Dim V1f As Double
                 Dim Att As AttributeReference
                 Dim Coll As AttributeCollection = Bt.AttributeCollection
                 For Each ObjID As ObjectId In Coll
@@ -420,18 +420,18 @@ Public Class CaidaTension
                             ' With two parts, both voltages take the second one, so "380/220"
                             ' gives 220 for each. If there is no TENSIONS attribute, or it has
                             ' more than two parts, both stay at 0.
-                            If Double.TryParse(Vfs(1), Vl3) Then
-                                Vl1 = Vl3
+                            If Double.TryParse(Vfs(1), V1f) Then
+                                V3f = V1f
                             Else
-                                Vl1 = 220
-                                Vl3 = 220
+                                V3f = 220
+                                V1f = 220
                             End If
                         ElseIf Vfs.Length = 1 Then
-                            If Double.TryParse(Vfs(0), Vl3) Then
-                                Vl1 = Vl3
+                            If Double.TryParse(Vfs(0), V1f) Then
+                                V3f = V1f
                             Else
-                                Vl1 = 220
-                                Vl3 = 220
+                                V3f = 220
+                                V1f = 220
                             End If
                         End If
                         Exit For
@@ -443,8 +443,8 @@ Public Class CaidaTension
                 ' voltages before walking its drops. The reset must come first because
                 ' CorrienteFullAP relies on every ESTADO being "0".
                 Limpiar("AP")
-                CorrienteFullAP(Vl1, Vl3)
-                CaidaFull(Bt.Handle.ToString, "AP", Vl1, Vl3)
+                CorrienteFullAP(V3f, V1f)
+                CaidaFull(Bt.Handle.ToString, "AP", V3f, V1f)
             Next
             tr.Commit()
         End Using
@@ -470,8 +470,8 @@ Public Class CaidaTension
                 If Bt Is Nothing Then Continue For
 
                 'Verificar tensiones
-                Dim Vl1 As Double
-                Dim Vl3 As Double
+                Dim V3f As Double
+                Dim V1f As Double
                 Dim Att As AttributeReference
                 Dim Coll As AttributeCollection = Bt.AttributeCollection
                 For Each ObjID As ObjectId In Coll
@@ -484,14 +484,14 @@ Public Class CaidaTension
                             ' The first part of TENSIONS is passed as V3f and the second as V1f,
                             ' so "380/220" gives V3f 380 and V1f 220. Each part that cannot be
                             ' parsed falls back to 220 on its own.
-                            If Not Double.TryParse(Vfs(0), Vl1) Then Vl1 = 220
-                            If Not Double.TryParse(Vfs(1), Vl3) Then Vl3 = 220
+                            If Not Double.TryParse(Vfs(0), V3f) Then V3f = 220
+                            If Not Double.TryParse(Vfs(1), V1f) Then V1f = 220
                         ElseIf Vfs.Length = 1 Then
-                            If Double.TryParse(Vfs(0), Vl3) Then
-                                Vl1 = Vl3
+                            If Double.TryParse(Vfs(0), V1f) Then
+                                V3f = V1f
                             Else
-                                Vl1 = 220
-                                Vl3 = 220
+                                V3f = 220
+                                V1f = 220
                             End If
                         End If
                         Exit For
@@ -501,9 +501,9 @@ Public Class CaidaTension
                 ' This follows the same order as the AP run: reset ESTADO, compute currents for
                 ' the whole drawing, then walk the drops from this SED.
                 Limpiar("SP")
-                CorrienteFullSP(Vl1, Vl3)
+                CorrienteFullSP(V3f, V1f)
 
-                CaidaFull(Bt.Handle.ToString, "SP", Vl1, Vl3)
+                CaidaFull(Bt.Handle.ToString, "SP", V3f, V1f)
             Next
             tr.Commit()
         End Using
