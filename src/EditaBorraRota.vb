@@ -180,7 +180,7 @@ Public Class EditaBorraRota
                 ' position.
                 BlkRef.Rotation = a
                 Dim BloqueNuevo As String = ""
-                Dim LineaNueva As String = ""
+                Dim HandleNuevo As String = ""
                 ' The block choice uses the unclamped l. A block named exactly BT_ACO_L_SM becomes
                 ' BT_ACO_C_SM when l <= AcomCorta_l. Any other BT_ACO name becomes BT_ACO_L_SM
                 ' when l > AcomCorta_l.
@@ -194,13 +194,13 @@ Public Class EditaBorraRota
                     End If
                 End If
                 If BloqueNuevo <> "" Then
-                    LineaNueva = BlockReferenceReplace(BlkRef.Handle.ToString, BloqueNuevo)
+                    HandleNuevo = BlockReferenceReplace(BlkRef.Handle.ToString, BloqueNuevo)
                     ' The value returned by BlockReferenceReplace is used as the new block's
                     ' handle. Its colour is 7 when TIPOCARGA is "1F" and 30 otherwise.
-                    Dim Color_Index As Integer = If(GetByHandle(LineaNueva, "TIPOCARGA").Equals("1F"), 7, 30)
-                    AsignarColorABloquePorHandle(LineaNueva, Color_Index)
+                    Dim Color_Index As Integer = If(GetByHandle(HandleNuevo, "TIPOCARGA").Equals("1F"), 7, 30)
+                    AsignarColorABloquePorHandle(HandleNuevo, Color_Index)
                 End If
-                Dim HandleL As String = GetByHandle(If(BloqueNuevo <> "", LineaNueva, BlkRef.Handle.ToString), "HANDLEL")
+                Dim HandleL As String = GetByHandle(If(BloqueNuevo <> "", HandleNuevo, BlkRef.Handle.ToString), "HANDLEL")
                 Dim LineaNuevaObjectID As ObjectId = db.GetObjectId(False, New Handle(Long.Parse(HandleL, NumberStyles.AllowHexSpecifier)), 0)
                 Dim LineaAcom As Line = tr.GetObject(LineaNuevaObjectID, OpenMode.ForWrite, False, True)
                 ' The drop line starts one drawing unit from the pole centre along angle a, at Z =

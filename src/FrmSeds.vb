@@ -99,34 +99,34 @@ Public Class FrmSeds
 
         Using acTrans As Transaction = acCurDb.TransactionManager.StartTransaction()
             Dim handleAntiguo As String = HandleBlock
-            Dim newBlockName As String = HandleBlock
+            Dim newBlockHandle As String = HandleBlock
             ' The block is replaced only when the chosen type differs from the current block name.
-            ' After that, newBlockName holds the new block's handle, not a name.
+            ' After that, newBlockHandle holds the new block's handle.
             If CboTipoSeds.Text <> ObtenerNombreBloquePorHandle(HandleBlock) Then
-                newBlockName = BlockReferenceReplace(HandleBlock, CboTipoSeds.Text)
-                ActualizarReferenciasHandleP(HandleBlock, newBlockName)
+                newBlockHandle = BlockReferenceReplace(HandleBlock, CboTipoSeds.Text)
+                ActualizarReferenciasHandleP(HandleBlock, newBlockHandle)
                 ' ESTRUCTURA stores the block's own handle, so it must be rewritten after the
                 ' replacement.
-                UpdateAttByHandle(newBlockName, newBlockName, "ESTRUCTURA")
-                Dim delHan() As String = Split(GetByHandle(newBlockName, "DELHANDLES"), "/")
+                UpdateAttByHandle(newBlockHandle, newBlockHandle, "ESTRUCTURA")
+                Dim delHan() As String = Split(GetByHandle(newBlockHandle, "DELHANDLES"), "/")
                 ' Index 0 is skipped. Every later handle in DELHANDLES gets the new block's handle
                 ' as its PREVHANDLE.
                 For i As Integer = 0 To delHan.Length - 1
                     If i <> 0 Then
-                        UpdateAttByHandle(delHan(i), newBlockName, "PREVHANDLE")
+                        UpdateAttByHandle(delHan(i), newBlockHandle, "PREVHANDLE")
                     End If
                 Next
                 If Combo2.Text <> "" Then
-                    UpdateAttByHandle(newBlockName.ToString, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
+                    UpdateAttByHandle(newBlockHandle.ToString, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
                 Else
-                    UpdateAttByHandle(newBlockName.ToString, Combo1.Text, "ARMADOP")
+                    UpdateAttByHandle(newBlockHandle.ToString, Combo1.Text, "ARMADOP")
                 End If
-                UpdateAttByHandle(newBlockName, Combo3.Text, "TCONDUCTOR")
-                UpdateAttByHandle(newBlockName, CboSubestaciones.Text, "SED")
-                UpdateAttByHandle(newBlockName, TextComent.Text, "COMENTARIO")
-                UpdateAttByHandle(newBlockName, TxtPotenciaA.Text, "KVA")
-                UpdateAttByHandle(newBlockName, TxtTensionP.Text, "TENSIONP")
-                UpdateAttByHandle(newBlockName, TxtTensionS.Text, "TENSIONS")
+                UpdateAttByHandle(newBlockHandle, Combo3.Text, "TCONDUCTOR")
+                UpdateAttByHandle(newBlockHandle, CboSubestaciones.Text, "SED")
+                UpdateAttByHandle(newBlockHandle, TextComent.Text, "COMENTARIO")
+                UpdateAttByHandle(newBlockHandle, TxtPotenciaA.Text, "KVA")
+                UpdateAttByHandle(newBlockHandle, TxtTensionP.Text, "TENSIONP")
+                UpdateAttByHandle(newBlockHandle, TxtTensionS.Text, "TENSIONS")
 
             Else
                 If Combo2.Text <> "" Then
