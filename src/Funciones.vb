@@ -1536,12 +1536,12 @@ Public Class Funciones
             Dim acBlkTblRec1 As BlockTableRecord
             acBlkTblRec1 = tr.GetObject(acBlkTbl(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
 
-            Dim PuntoNew As New BlockReference(pto, acBlkTblRec.ObjectId)
-            PuntoNew.Rotation = angleInsertBL
-            PuntoNew.Layer = currentLayer
+            Dim BloqueNuevo As New BlockReference(pto, acBlkTblRec.ObjectId)
+            BloqueNuevo.Rotation = angleInsertBL
+            BloqueNuevo.Layer = currentLayer
 
-            acBlkTblRec1.AppendEntity(PuntoNew)
-            tr.AddNewlyCreatedDBObject(PuntoNew, True)
+            acBlkTblRec1.AppendEntity(BloqueNuevo)
+            tr.AddNewlyCreatedDBObject(BloqueNuevo, True)
 
             ' Ahora añadimos atributos con los valores guardados
             If acBlkTblRec.HasAttributeDefinitions Then
@@ -1553,7 +1553,7 @@ Public Class Funciones
                         Dim attRef As New AttributeReference()
                         ' Using the new reference's BlockTransform places the attribute where the
                         ' definition puts it relative to the inserted block.
-                        attRef.SetAttributeFromBlock(attDef, PuntoNew.BlockTransform)
+                        attRef.SetAttributeFromBlock(attDef, BloqueNuevo.BlockTransform)
 
                         If attDef.IsMTextAttributeDefinition Then
                             attRef.UpdateMTextAttribute()
@@ -1564,7 +1564,7 @@ Public Class Funciones
                             attRef.TextString = dicAttributes(attDef.Tag)
                         End If
 
-                        PuntoNew.AttributeCollection.AppendAttribute(attRef)
+                        BloqueNuevo.AttributeCollection.AppendAttribute(attRef)
                         tr.AddNewlyCreatedDBObject(attRef, True)
                     End If
                 Next
@@ -1572,7 +1572,7 @@ Public Class Funciones
 
             tr.Commit()
 
-            Return PuntoNew.Handle.ToString
+            Return BloqueNuevo.Handle.ToString
 
         End Using
 
