@@ -366,7 +366,7 @@ Public Class Insertar
             ' Abrir la tabla de bloques
             Dim blkTable As BlockTable = trans.GetObject(db.BlockTableId, OpenMode.ForRead)
             Dim blkTableRec As BlockTableRecord = trans.GetObject(blkTable(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
-            Dim tipAcom As String = LeerValorPorClave("SED_tipo")
+            Dim SED_tipo As String = LeerValorPorClave("SED_tipo")
             Dim SED_Config As String = LeerValorPorClave("SED_Config")
             ' SED_KVA, SED_FP and SED_FS are converted to Double with the current culture, so
             ' non-numeric text throws InvalidCastException.
@@ -378,7 +378,7 @@ Public Class Insertar
             Dim tipConductor As String = LeerValorPorClave("ConductorBT")
             Dim tipArmado As String = LeerValorPorClave("ArmadoBT")
             ' SED_tipo names the substation block, which must already be defined in the drawing.
-            Dim blockDefRecord As BlockTableRecord = DirectCast(trans.GetObject(blkTable(tipAcom), OpenMode.ForRead, False), BlockTableRecord)
+            Dim blockDefRecord As BlockTableRecord = DirectCast(trans.GetObject(blkTable(SED_tipo), OpenMode.ForRead, False), BlockTableRecord)
             Dim blockRef As New BlockReference(DirectionP1, blockDefRecord.ObjectId)
             ' Establecer la rotación del bloque
             blockRef.Rotation = Rotacion
