@@ -118,7 +118,7 @@ Public Class Herramientas
         End If
 
         ' Conjuntos
-        Dim secundarios, acometidas, puestas, cdas, aco, murs As New SortedSet(Of String)
+        Dim secundarios, luminarias, puestas, cdas, aco, murs As New SortedSet(Of String)
 
         ' 1) Leer los atributos FIJOS sólo para traer list de secundarios, primarios y acometidas (SOPORTES)
         Using tr As Transaction = dbs.TransactionManager.StartTransaction()
@@ -140,7 +140,7 @@ Public Class Herramientas
                     End If
 
                     If btr.Name.StartsWith("BT_ALU") Then
-                        acometidas.Add(btr.Name)
+                        luminarias.Add(btr.Name)
                     End If
 
                     If btr.Name.StartsWith("BT_PAT") Then
@@ -201,7 +201,7 @@ Public Class Herramientas
                 If psra.Status = PromptStatus.OK Then
                     For Each objA In psra.Value
                         Dim bru = CType(tr.GetObject(objA.ObjectId, OpenMode.ForRead), BlockReference)
-                        acometidas.Add(bru.Name)
+                        luminarias.Add(bru.Name)
                     Next
                 End If
                 If psrp.Status = PromptStatus.OK Then
@@ -251,7 +251,7 @@ Public Class Herramientas
 
         ' Extender encabezados con los nombres obtenidos
         headers.AddRange(secundarios)
-        headers.AddRange(acometidas)
+        headers.AddRange(luminarias)
         headers.AddRange(puestas)
         headers.AddRange(cdas)
         headers.AddRange(aco)
@@ -363,8 +363,8 @@ Public Class Herramientas
 
                 Next
 
-                ' B) Contar elementos Acometidas
-                For Each tipoBlock As String In acometidas
+                ' B) Contar elementos Luminarias
+                For Each tipoBlock As String In luminarias
                     Dim filterConteos As New SelectionFilter(New TypedValue() {
                     New TypedValue(0, "INSERT"),
                     New TypedValue(2, tipoBlock)
