@@ -822,7 +822,7 @@ Public Class Funciones
             Dim var_PosteResult As String = ss.ToString() + " 0 0 0 0 0 0 0"
             'crea las variables necesarias para realizar el campo
             Dim var_Count As Double = 0
-            Dim var_Pat As String
+            Dim var_ArmadoAux As String
             If selRes.Status = PromptStatus.OK Then
                 ' Iterate through the selection set
                 For Each acEntObj As SelectedObject In selSet
@@ -835,15 +835,15 @@ Public Class Funciones
                                 Case "ARMADOP"
                                     Dim matArmaP() As String = Split(attRef.TextString, "+")
                                     If matArmaP.Length = 1 Then
-                                        var_Pat = -1
+                                        var_ArmadoAux = -1
                                     Else
-                                        var_Pat = Mid(matArmaP(1), 2, 1)
+                                        var_ArmadoAux = Mid(matArmaP(1), 2, 1)
                                     End If
                                     ' The digit is the second character of the part before '+'
                                     ' and, if present, of the part after it. Text without '+'
                                     ' passes −1, so only one entry is raised. Digits must be 1–7
                                     ' to fit the vector.
-                                    var_PosteResult = Sum2Matrix(var_PosteResult, CInt(Mid(matArmaP(0), 2, 1)), var_Pat)
+                                    var_PosteResult = Sum2Matrix(var_PosteResult, CInt(Mid(matArmaP(0), 2, 1)), var_ArmadoAux)
                             End Select
                         Next
 
