@@ -99,8 +99,8 @@ Public Class FmExportar
 
                 ' Every row from this drawing gets the same file name, extension included, in
                 ' NOMBRE.
-                Dim balance_db As String = Path.GetFileName(file)
-                Dim num_poste As String = "0"
+                Dim nombreArchivo As String = Path.GetFileName(file)
+                Dim identificador As String = "0"
 
                 Using tr As Transaction = db.TransactionManager.StartTransaction()
                     ' Open the Block Table for Read
@@ -111,7 +111,7 @@ Public Class FmExportar
                      tr.GetObject(bt(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
                     ' Get Identificador: the drawing ID is its MiAppConfig setting. It stays "0"
                     ' when the setting is absent.
-                    num_poste = If(Funciones.LeerValorPorClave("Identificador", db), num_poste)
+                    identificador = If(Funciones.LeerValorPorClave("Identificador", db), identificador)
                     For Each entId As ObjectId In btr
                         ' Checking the class name before GetObject avoids opening entities that
                         ' are not block inserts.
@@ -133,8 +133,8 @@ Public Class FmExportar
 
                                     ' ID and NOMBRE take columns 1 and 2, so attribute position i
                                     ' is written to column i + 3.
-                                    sht.Cells(fila, 1).Value = num_poste
-                                    sht.Cells(fila, 2).Value = balance_db
+                                    sht.Cells(fila, 1).Value = identificador
+                                    sht.Cells(fila, 2).Value = nombreArchivo
 
                                     Dim i As Integer = 0
                                     For Each id As ObjectId In br.AttributeCollection
@@ -271,8 +271,8 @@ Public Class FmExportar
                 Dim db As New Autodesk.AutoCAD.DatabaseServices.Database(False, True)
                 db.ReadDwgFile(file, FileOpenMode.OpenForReadAndAllShare, True, "")
 
-                Dim balance_db As String = Path.GetFileName(file)
-                Dim num_poste As String = "0"
+                Dim nombreArchivo As String = Path.GetFileName(file)
+                Dim identificador As String = "0"
                 Using tr As Transaction = db.TransactionManager.StartTransaction()
                     ' Open the Block Table for Read
                     Dim bt As BlockTable = _
@@ -281,7 +281,7 @@ Public Class FmExportar
                     Dim btr As BlockTableRecord = _
                      tr.GetObject(bt(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
                     ' Get Identificador: same drawing ID lookup as the BT branch, "0" when absent.
-                    num_poste = If(Funciones.LeerValorPorClave("Identificador", db), num_poste)
+                    identificador = If(Funciones.LeerValorPorClave("Identificador", db), identificador)
 
                     For Each entId As ObjectId In btr
                         If entId.ObjectClass.DxfName = "INSERT" Then
@@ -298,8 +298,8 @@ Public Class FmExportar
                                     Dim vdata(20) As String '21 objetos
                                     Dim Bl As Integer = 0
 
-                                    sht.Cells(fila, 1).Value = num_poste
-                                    sht.Cells(fila, 2).Value = balance_db
+                                    sht.Cells(fila, 1).Value = identificador
+                                    sht.Cells(fila, 2).Value = nombreArchivo
 
                                     Dim i As Integer = 0
                                     For Each id As ObjectId In br.AttributeCollection
