@@ -125,11 +125,11 @@ Class FrmEstructuras
             Dim blockIdx As ObjectId = acCurDb.GetObjectId(False, New Handle(Int64.Parse(HandleBlock, System.Globalization.NumberStyles.AllowHexSpecifier)), 0)
             Dim acEnt As BlockReference = acTrans.GetObject(blockIdx, OpenMode.ForRead)
 
-            Dim SED As Object
+            Dim EsMT As Object
             Dim prefixList As String() = {"MT_SOP", "MT_PD", "MT_SED"}
-            ' SED is True for MT_SOP, MT_PD and MT_SED names. It selects the KSP/KAP lookup and
+            ' EsMT is True for MT_SOP, MT_PD and MT_SED names. It selects the KSP/KAP lookup and
             ' turns off automatic armado.
-            SED = prefixList.Any(Function(prefix) acEnt.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            EsMT = prefixList.Any(Function(prefix) acEnt.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             ' The armado is written back in the same "principal+auxiliar" form that Load splits.
             ' "/S" is not added back.
             If Combo2.Text <> "" Then
@@ -143,8 +143,8 @@ Class FrmEstructuras
             UpdateAttByHandle(HandleBlock, If(ChkVf.Checked, 1, 0), "VANOFLOJO")
             UpdateAttByHandle(HandleBlock, CboCimentaciones.Text, "CIMENTACION")
             UpdateAttByHandle(HandleBlock, TxtConductor.Text, "")
-            UpdateAttByHandle(HandleBlock, Insertar.FindKsp(TxtConductor.Text, SED), "KSP")
-            UpdateAttByHandle(HandleBlock, Insertar.FindKap(TxtConductor.Text, SED), "KAP")
+            UpdateAttByHandle(HandleBlock, Insertar.FindKsp(TxtConductor.Text, EsMT), "KSP")
+            UpdateAttByHandle(HandleBlock, Insertar.FindKap(TxtConductor.Text, EsMT), "KAP")
             UpdateAttByHandle(HandleBlock, TextComent.Text, "COMENTARIO")
 
             UpdateAttByHandle(HandleBlock, TxtCantidad.Text, "POSTE_CANT")
@@ -194,7 +194,7 @@ Class FrmEstructuras
                 UpdateAttByHandle(PrevHandle, UpdateDeleteHandlesP, "DELHANDLES")
                 HandleBlock = NuevoBloque
             End If
-            If SED <> True And ChkAutoArmado.Checked Then
+            If EsMT <> True And ChkAutoArmado.Checked Then
                 ' Armado is recomputed both for this structure and for the one named in its
                 ' PREVHANDLE.
                 UpdateAttByHandle(HandleBlock, Funciones.AutoArmado(HandleBlock), "ARMADOP")
