@@ -53,19 +53,19 @@ Public Class FrmSeds
                 docs.MdiActiveDocument.Editor.WriteMessage("No está conectado a una DB" & vbCrLf & ex.Message)
             End Try
 
-            Dim handleArmado As String
+            Dim armadoPrincipal As String
             ' ARMADOP holds "principal+auxiliar", split at the first "+", and "/S" is removed from
             ' both parts. Example: "A1/S+A2" gives Combo1 "A1" and Combo2 "A2". With no "+", the
             ' whole value goes to Combo1.
             If InStr(1, GetByHandle(HandleBlock.ToString, "ARMADOP"), "+") Then
-                handleArmado = Mid(GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
-                Combo1.Text = Replace(handleArmado, "/S", "")
-                Dim handleArmado2 As String
-                handleArmado2 = Mid(GetByHandle(HandleBlock, "ARMADOP"), InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") + 1, Len(GetByHandle(HandleBlock, "ARMADOP")))
-                Combo2.Text = Replace(handleArmado2, "/S", "")
+                armadoPrincipal = Mid(GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
+                Combo1.Text = Replace(armadoPrincipal, "/S", "")
+                Dim armadoAuxiliar As String
+                armadoAuxiliar = Mid(GetByHandle(HandleBlock, "ARMADOP"), InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") + 1, Len(GetByHandle(HandleBlock, "ARMADOP")))
+                Combo2.Text = Replace(armadoAuxiliar, "/S", "")
             Else
-                handleArmado = GetByHandle(HandleBlock, "ARMADOP")
-                Combo1.Text = Replace(handleArmado, "/S", "")
+                armadoPrincipal = GetByHandle(HandleBlock, "ARMADOP")
+                Combo1.Text = Replace(armadoPrincipal, "/S", "")
                 Combo2.Text = ""
             End If
 
