@@ -7,11 +7,11 @@ Imports System.Data.OleDb
 Imports MySql.Data.MySqlClient
 
 Public Class ADO
-    Public Shared Sub Retrieve_Records(ByVal Srtsql As String)
+    Public Shared Sub Retrieve_Records(ByVal PathBD As String)
         ' HDR=YES makes the first row of each sheet the column names, so TIPOV in the WHERE
         ' clauses must be a header cell. The inner quotes keep both extended properties together
         ' as one value.
-        Dim connectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Srtsql & ";Extended Properties=" & Chr(34) & "Excel 12.0 Xml;HDR=YES" & Chr(34) & ";"
+        Dim connectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & PathBD & ";Extended Properties=" & Chr(34) & "Excel 12.0 Xml;HDR=YES" & Chr(34) & ";"
         Dim con As OleDbConnection = New OleDbConnection(connectionString)
         Dim cmdArmadosBT As OleDbCommand
         Dim cmdArmadosMT As OleDbCommand

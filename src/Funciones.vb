@@ -1879,10 +1879,10 @@ Public Class Funciones
     End Function
 
     ''' <summary>
-    ''' Returns the names of all block definitions starting with startLayer, compared
+    ''' Returns the names of all block definitions starting with prefijo, compared
     ''' case-sensitively; anonymous and layout blocks are included when they match.
     ''' </summary>
-    Public Shared Function ObtenerNombresBloques(ByVal startLayer As String) As List(Of String)
+    Public Shared Function ObtenerNombresBloques(ByVal prefijo As String) As List(Of String)
         Dim doc As Document = Core.Application.DocumentManager.MdiActiveDocument
         Dim db As Database = doc.Database
         Dim ed As Editor = doc.Editor
@@ -1901,7 +1901,7 @@ Public Class Funciones
                 Dim nombreBloque As String = blkDef.Name
 
                 ' Verificar si el nombre del bloque cumple con la condición de inicio del texto
-                If nombreBloque.StartsWith(startLayer) Then
+                If nombreBloque.StartsWith(prefijo) Then
 
                     listaNombres.Add(nombreBloque)
                 End If
