@@ -11,18 +11,18 @@ Partial Public Class FrmMonitoreo
     ''' </summary>
     Private Sub Trkbar_ScrollAHP(sender As Object, e As EventArgs) Handles TrkbarAHP.Scroll
         ValidarTrackbar(TrkbarAHP, LblAAHP)
-        Dim valorbarra, ValorTarcubr As Integer
+        Dim valorbarra, ValorTrackbar As Integer
         Dim colorlabel As Color
 
 
-        ValorTarcubr = TrkbarAHP.Value
+        ValorTrackbar = TrkbarAHP.Value
         ' Positions above 98 count up from 1 in blue and the rest count up from 2 in red, e.g. 103
         ' gives 5 blue and 95 gives 5 red.
-        If ValorTarcubr > 98 Then
-            valorbarra = ValorTarcubr - 98
+        If ValorTrackbar > 98 Then
+            valorbarra = ValorTrackbar - 98
             colorlabel = Color.Blue
         Else
-            valorbarra = 100 - ValorTarcubr
+            valorbarra = 100 - ValorTrackbar
             colorlabel = Color.Red
 
         End If

@@ -1825,11 +1825,11 @@ Public Class Funciones
         acRegAppTbl = tr.GetObject(db.RegAppTableId, OpenMode.ForRead)
 
         If acRegAppTbl.Has(appName) = False Then
-            Dim rrr As New RegAppTableRecord()
-            rrr.Name = appName
+            Dim acRegAppTblRec As New RegAppTableRecord()
+            acRegAppTblRec.Name = appName
             acRegAppTbl.UpgradeOpen()
-            acRegAppTbl.Add(rrr)
-            tr.AddNewlyCreatedDBObject(rrr, True)
+            acRegAppTbl.Add(acRegAppTblRec)
+            tr.AddNewlyCreatedDBObject(acRegAppTblRec, True)
         End If
 
         ' Obtener XData existente
