@@ -418,7 +418,7 @@ Public Class Funciones
         Dim epsilon1 As Double = (5 * epsilon * epsilon / 3)
         Dim Betha As Double = (35 * epsilon * epsilon * epsilon / 27)
 
-        Dim AA0 As Double = 0.9996 * c * (Bo - epsilon * sen4BoCoscwBo + epsilon1 * sen6BoCoscwBo - Betha * sen8BoCoscwBo)
+        Dim AA0 As Double = ko * c * (Bo - epsilon * sen4BoCoscwBo + epsilon1 * sen6BoCoscwBo - Betha * sen8BoCoscwBo)
         b = (utm.Y - AA0) / m
 
         'Se calcula el valor de phi1
