@@ -48,13 +48,13 @@ Partial Public Class FrmMonitoreo
         mA(0, 0) = 1
         ' IIf evaluates both branches, so every label's text must parse as a number whatever its
         ' colour.
-        mA(0, 1) = IIf(Label122.ForeColor = Color.Blue, CDbl(Label122.Text), CDbl(1 / CDbl(Label122.Text)))
-        mA(0, 2) = IIf(Label116.ForeColor = Color.Blue, CDbl(Label116.Text), CDbl(1 / CDbl(Label116.Text)))
-        mA(1, 0) = IIf(Label122.ForeColor = Color.Blue, CDbl(1 / CDbl(Label122.Text)), CDbl(Label122.Text))
+        mA(0, 1) = IIf(Label122.ForeColor = Color.Blue, CDbl(Label122.Text), 1 / CDbl(Label122.Text))
+        mA(0, 2) = IIf(Label116.ForeColor = Color.Blue, CDbl(Label116.Text), 1 / CDbl(Label116.Text))
+        mA(1, 0) = IIf(Label122.ForeColor = Color.Blue, 1 / CDbl(Label122.Text), CDbl(Label122.Text))
         mA(1, 1) = 1
-        mA(1, 2) = IIf(Label115.ForeColor = Color.Blue, CDbl(Label115.Text), CDbl(1 / CDbl(Label115.Text)))
-        mA(2, 0) = IIf(Label116.ForeColor = Color.Blue, CDbl(1 / CDbl(Label116.Text)), CDbl(Label116.Text))
-        mA(2, 1) = IIf(Label115.ForeColor = Color.Blue, CDbl(1 / CDbl(Label115.Text)), CDbl(Label115.Text))
+        mA(1, 2) = IIf(Label115.ForeColor = Color.Blue, CDbl(Label115.Text), 1 / CDbl(Label115.Text))
+        mA(2, 0) = IIf(Label116.ForeColor = Color.Blue, 1 / CDbl(Label116.Text), CDbl(Label116.Text))
+        mA(2, 1) = IIf(Label115.ForeColor = Color.Blue, 1 / CDbl(Label115.Text), CDbl(Label115.Text))
         mA(2, 2) = 1
 
         Dim EigenVectorCoD = CallHeightAHP(mA)
@@ -106,8 +106,8 @@ Partial Public Class FrmMonitoreo
 
         Dim MatrixA = New Double(1, 1) {}
         MatrixA(0, 0) = 1
-        MatrixA(0, 1) = IIf(Label201.ForeColor = Color.Blue, CDbl(Label201.Text), CDbl(1 / CDbl(Label201.Text)))
-        MatrixA(1, 0) = IIf(Label201.ForeColor = Color.Blue, CDbl(1 / CDbl(Label201.Text)), CDbl(Label201.Text))
+        MatrixA(0, 1) = IIf(Label201.ForeColor = Color.Blue, CDbl(Label201.Text), 1 / CDbl(Label201.Text))
+        MatrixA(1, 0) = IIf(Label201.ForeColor = Color.Blue, 1 / CDbl(Label201.Text), CDbl(Label201.Text))
         MatrixA(1, 1) = 1
 
         Dim EigenvectorL = CallHeightAHP(MatrixA)
@@ -209,20 +209,20 @@ Partial Public Class FrmMonitoreo
         ' diagonal and inverted below it when blue, and the other way round when red.
         Dim MatrixA = New Double(3, 3) {}
         MatrixA(0, 0) = 1
-        MatrixA(0, 1) = IIf(Label280.ForeColor = Color.Blue, CDbl(Label280.Text), CDbl(1 / CDbl(Label280.Text)))
-        MatrixA(0, 2) = IIf(Label274.ForeColor = Color.Blue, CDbl(Label274.Text), CDbl(1 / CDbl(Label274.Text)))
-        MatrixA(0, 3) = IIf(Label268.ForeColor = Color.Blue, CDbl(Label268.Text), CDbl(1 / CDbl(Label268.Text)))
-        MatrixA(1, 0) = IIf(Label280.ForeColor = Color.Blue, CDbl(1 / CDbl(Label280.Text)), CDbl(Label280.Text))
+        MatrixA(0, 1) = IIf(Label280.ForeColor = Color.Blue, CDbl(Label280.Text), 1 / CDbl(Label280.Text))
+        MatrixA(0, 2) = IIf(Label274.ForeColor = Color.Blue, CDbl(Label274.Text), 1 / CDbl(Label274.Text))
+        MatrixA(0, 3) = IIf(Label268.ForeColor = Color.Blue, CDbl(Label268.Text), 1 / CDbl(Label268.Text))
+        MatrixA(1, 0) = IIf(Label280.ForeColor = Color.Blue, 1 / CDbl(Label280.Text), CDbl(Label280.Text))
         MatrixA(1, 1) = 1
-        MatrixA(1, 2) = IIf(Label273.ForeColor = Color.Blue, CDbl(Label273.Text), CDbl(1 / CDbl(Label273.Text)))
-        MatrixA(1, 3) = IIf(Label267.ForeColor = Color.Blue, CDbl(Label267.Text), CDbl(1 / CDbl(Label267.Text)))
-        MatrixA(2, 0) = IIf(Label274.ForeColor = Color.Blue, CDbl(1 / CDbl(Label274.Text)), CDbl(Label274.Text))
-        MatrixA(2, 1) = IIf(Label273.ForeColor = Color.Blue, CDbl(1 / CDbl(Label273.Text)), CDbl(Label273.Text))
+        MatrixA(1, 2) = IIf(Label273.ForeColor = Color.Blue, CDbl(Label273.Text), 1 / CDbl(Label273.Text))
+        MatrixA(1, 3) = IIf(Label267.ForeColor = Color.Blue, CDbl(Label267.Text), 1 / CDbl(Label267.Text))
+        MatrixA(2, 0) = IIf(Label274.ForeColor = Color.Blue, 1 / CDbl(Label274.Text), CDbl(Label274.Text))
+        MatrixA(2, 1) = IIf(Label273.ForeColor = Color.Blue, 1 / CDbl(Label273.Text), CDbl(Label273.Text))
         MatrixA(2, 2) = 1
-        MatrixA(2, 3) = IIf(Label266.ForeColor = Color.Blue, CDbl(Label266.Text), CDbl(1 / CDbl(Label266.Text)))
-        MatrixA(3, 0) = IIf(Label268.ForeColor = Color.Blue, CDbl(1 / CDbl(Label268.Text)), CDbl(Label268.Text))
-        MatrixA(3, 1) = IIf(Label267.ForeColor = Color.Blue, CDbl(1 / CDbl(Label267.Text)), CDbl(Label267.Text))
-        MatrixA(3, 2) = IIf(Label266.ForeColor = Color.Blue, CDbl(1 / CDbl(Label266.Text)), CDbl(Label266.Text))
+        MatrixA(2, 3) = IIf(Label266.ForeColor = Color.Blue, CDbl(Label266.Text), 1 / CDbl(Label266.Text))
+        MatrixA(3, 0) = IIf(Label268.ForeColor = Color.Blue, 1 / CDbl(Label268.Text), CDbl(Label268.Text))
+        MatrixA(3, 1) = IIf(Label267.ForeColor = Color.Blue, 1 / CDbl(Label267.Text), CDbl(Label267.Text))
+        MatrixA(3, 2) = IIf(Label266.ForeColor = Color.Blue, 1 / CDbl(Label266.Text), CDbl(Label266.Text))
         MatrixA(3, 3) = 1
 
         Dim EigenvectorP = CallHeightAHP(MatrixA)
@@ -290,13 +290,13 @@ Partial Public Class FrmMonitoreo
         ' Rows and columns are A, B, C, with the same blue and red rule as the other matrices.
         Dim MatrixA = New Double(2, 2) {}
         MatrixA(0, 0) = 1
-        MatrixA(0, 1) = IIf(Label359.ForeColor = Color.Blue, CDbl(Label359.Text), CDbl(1 / CDbl(Label359.Text)))
-        MatrixA(0, 2) = IIf(Label353.ForeColor = Color.Blue, CDbl(Label353.Text), CDbl(1 / CDbl(Label353.Text)))
-        MatrixA(1, 0) = IIf(Label359.ForeColor = Color.Blue, CDbl(1 / CDbl(Label359.Text)), CDbl(Label359.Text))
+        MatrixA(0, 1) = IIf(Label359.ForeColor = Color.Blue, CDbl(Label359.Text), 1 / CDbl(Label359.Text))
+        MatrixA(0, 2) = IIf(Label353.ForeColor = Color.Blue, CDbl(Label353.Text), 1 / CDbl(Label353.Text))
+        MatrixA(1, 0) = IIf(Label359.ForeColor = Color.Blue, 1 / CDbl(Label359.Text), CDbl(Label359.Text))
         MatrixA(1, 1) = 1
-        MatrixA(1, 2) = IIf(Label352.ForeColor = Color.Blue, CDbl(Label352.Text), CDbl(1 / CDbl(Label352.Text)))
-        MatrixA(2, 0) = IIf(Label353.ForeColor = Color.Blue, CDbl(1 / CDbl(Label353.Text)), CDbl(Label353.Text))
-        MatrixA(2, 1) = IIf(Label352.ForeColor = Color.Blue, CDbl(1 / CDbl(Label352.Text)), CDbl(Label352.Text))
+        MatrixA(1, 2) = IIf(Label352.ForeColor = Color.Blue, CDbl(Label352.Text), 1 / CDbl(Label352.Text))
+        MatrixA(2, 0) = IIf(Label353.ForeColor = Color.Blue, 1 / CDbl(Label353.Text), CDbl(Label353.Text))
+        MatrixA(2, 1) = IIf(Label352.ForeColor = Color.Blue, 1 / CDbl(Label352.Text), CDbl(Label352.Text))
         MatrixA(2, 2) = 1
 
         Dim EigenvectorPa = CallHeightAHP(MatrixA)
