@@ -426,7 +426,7 @@ Public Class Insertar
                                 Case "KAP"
                                     attRef.TextString = FindKap(tipConductor, False)
                                 Case Else
-                                    attRef.TextString = DirectCast(obj, AttributeDefinition).TextString
+                                    attRef.TextString = attDef.TextString
                             End Select
                             blockRef.AttributeCollection.AppendAttribute(attRef)
                             trans.AddNewlyCreatedDBObject(attRef, True)
@@ -696,7 +696,7 @@ Public Class Insertar
                                     Case "FS"
                                         attRef.TextString = LeerValorPorClave("FS_ALU")
                                     Case Else
-                                        attRef.TextString = DirectCast(obj, AttributeDefinition).TextString
+                                        attRef.TextString = attDef.TextString
                                 End Select
                                 blockRef.AttributeCollection.AppendAttribute(attRef)
                                 tr.AddNewlyCreatedDBObject(attRef, True)
@@ -822,7 +822,7 @@ Public Class Insertar
                                     Case "FS"
                                         attRef.TextString = LeerValorPorClave("FS_ACO")
                                     Case Else
-                                        attRef.TextString = DirectCast(obj, AttributeDefinition).TextString
+                                        attRef.TextString = attDef.TextString
                                 End Select
                                 blockRef.AttributeCollection.AppendAttribute(attRef)
                                 tr.AddNewlyCreatedDBObject(attRef, True)
@@ -1180,7 +1180,7 @@ Public Class Insertar
                                 Case "HLINE"
                                     attRef.TextString = HPostLine1
                                 Case Else
-                                    attRef.TextString = DirectCast(obj, AttributeDefinition).TextString
+                                    attRef.TextString = attDef.TextString
                             End Select
                             PostBlock1.AttributeCollection.AppendAttribute(attRef)
                             trans.AddNewlyCreatedDBObject(attRef, True)
