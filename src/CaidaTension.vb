@@ -59,8 +59,7 @@ Public Class CaidaTension
             Dim Delta As Double = Vano * AcumCorriente * kcond / 1000
             ' CAIDASP here holds only this span's drop; unlike CaidaFull, the value stored on Hpd
             ' is not added in.
-            Dim UpDelta As Double = Delta + 0
-            UpdateAttByHandle(DelHands(i), UpDelta, "CAIDASP")
+            UpdateAttByHandle(DelHands(i), Delta, "CAIDASP")
             CaidaFullMT(DelHands(i), v3f)
         Next
     End Sub

@@ -366,8 +366,7 @@ Public Class EditaBorraRota
                     ' and KSP = MxCablesBT(2, 3). Fewer than two parts throws
                     ' IndexOutOfRangeException.
                     Dim Str As String() = Split(HandleBlock, " ")
-                    Dim KCON As String = Str(1)
-                    KCON = MxCablesBT(2, CInt(Str(1)))
+                    Dim KCON As String = MxCablesBT(2, CInt(Str(1)))
                     ' Downstream poles are updated first, and the picked pole is updated
                     ' afterwards below.
                     Call RecorreAdelante(BlkRef.Handle.ToString, Str(0), KCON)

@@ -21,8 +21,7 @@ Public Class FmExportar
                         k += 1
                         ' Keeps the text after the last backslash. For "E:\a\b.dwg" the last "\"
                         ' is at 5, so Mid(file, 6, 10 - 5) gives "b.dwg".
-                        Dim Text As String = Mid(file, InStrRev(file, "\") + 1, file.Length - InStrRev(file, "\"))
-                        ListBox1.Items.Add(Text)
+                        ListBox1.Items.Add(Mid(file, InStrRev(file, "\") + 1, file.Length - InStrRev(file, "\")))
                     Next
                     ' Button2 reads this label as the progress bar maximum, so it must hold the
                     ' count of files that the export will read.
@@ -215,9 +214,8 @@ Public Class FmExportar
 
 
             If file1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim sveFileNam1 As String = file1.FileName
                 ' Only an OK result saves the workbook. The form then closes in either case.
-                wb.SaveAs(sveFileNam1)
+                wb.SaveAs(file1.FileName)
                 wb.Close(False)
             End If
 
@@ -396,8 +394,7 @@ Public Class FmExportar
 
 
             If file1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim sveFileNam1 As String = file1.FileName
-                wb.SaveAs(sveFileNam1)
+                wb.SaveAs(file1.FileName)
                 wb.Close(False)
             End If
 

@@ -64,7 +64,7 @@ Friend Class FrmAcometidas2
         Dim mat As String
         ' Four space-separated flags in the order Chkins, Chkco, Chinsm, then a fixed 0; e.g. "1 0
         ' 1 0".
-        mat = CStr(IIf(Chkins.Checked = True, 1, 0) & " " & IIf(Chkco.Checked = True, 1, 0) & " " & IIf(Chinsm.Checked = True, 1, 0) & " " & "0")
+        mat = IIf(Chkins.Checked = True, 1, 0) & " " & IIf(Chkco.Checked = True, 1, 0) & " " & IIf(Chinsm.Checked = True, 1, 0) & " " & "0"
         ' The result must lie within PrBarR's Minimum to Maximum, 0 to 100 by default, or
         ' assigning Value throws.
         PrBarR.Value = ProdMatrix2D(mat, CStr(LeerValorPorClave("AhpCoDsub")))
@@ -74,9 +74,7 @@ Friend Class FrmAcometidas2
         ' The swapped block gets a new handle, so HandleBlock is reassigned before any attribute
         ' or colour update.
         If CboAcoBlocks.Text <> ObtenerNombreBloquePorHandle(HandleBlock) Then
-            Dim ss As Object
-            ss = BlockReferenceReplace(HandleBlock, CboAcoBlocks.Text)
-            HandleBlock = ss
+            HandleBlock = BlockReferenceReplace(HandleBlock, CboAcoBlocks.Text)
         End If
         ' Any state but 1F checked, including neither option checked, is written as 3F with colour
         ' 30.

@@ -66,13 +66,10 @@ Public Class FrmAl
     End Sub
     Private Sub Aceptar_Click(sender As Object, e As EventArgs) Handles Aceptar.Click
 
-            Dim NewBlockHandle As Object
-
             ' Swap the block before writing attributes, so the writes below target the new
             ' reference's handle.
             If CboTipoAP.Text <> "" AndAlso CboTipoAP.Text <> ObtenerNombreBloquePorHandle(HandleBlock) Then
-                NewBlockHandle = BlockReferenceReplace(HandleBlock, CboTipoAP.Text)
-                HandleBlock = NewBlockHandle
+                HandleBlock = BlockReferenceReplace(HandleBlock, CboTipoAP.Text)
             End If
 
 

@@ -77,7 +77,7 @@ Class FrmEstructuras
             End Try
 
             'BLOQUES
-            If InStr(1, Funciones.GetByHandle(HandleBlock.ToString(), "ARMADOP"), "+") <> 0 Then
+            If InStr(1, Funciones.GetByHandle(HandleBlock, "ARMADOP"), "+") <> 0 Then
                 Dim ArmadoP As String = Mid(Funciones.GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, Funciones.GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
                 Combo1.Text = Replace(ArmadoP, "/S", "")
                 Dim ArmadoS As String = Mid(Funciones.GetByHandle(HandleBlock, "ARMADOP"), InStr(1, Funciones.GetByHandle(HandleBlock, "ARMADOP"), "+") + 1, Len(Funciones.GetByHandle(HandleBlock, "ARMADOP")))
@@ -133,9 +133,9 @@ Class FrmEstructuras
             ' The armado is written back in the same "principal+auxiliar" form that Load splits.
             ' "/S" is not added back.
             If Combo2.Text <> "" Then
-                UpdateAttByHandle(HandleBlock.ToString(), Combo1.Text + "+" + Combo2.Text, "ARMADOP")
+                UpdateAttByHandle(HandleBlock, Combo1.Text + "+" + Combo2.Text, "ARMADOP")
             Else
-                UpdateAttByHandle(HandleBlock.ToString(), Combo1.Text, "ARMADOP")
+                UpdateAttByHandle(HandleBlock, Combo1.Text, "ARMADOP")
             End If
             ' Check boxes are stored as 1 or 0, which Load turns back into Checked.
             UpdateAttByHandle(HandleBlock, If(ChkAutoArmado.Checked, 1, 0), "AUTOARMADO")

@@ -57,7 +57,7 @@ Public Class FrmSeds
             ' ARMADOP holds "principal+auxiliar", split at the first "+", and "/S" is removed from
             ' both parts. Example: "A1/S+A2" gives Combo1 "A1" and Combo2 "A2". With no "+", the
             ' whole value goes to Combo1.
-            If InStr(1, GetByHandle(HandleBlock.ToString, "ARMADOP"), "+") Then
+            If InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") Then
                 armadoPrincipal = Mid(GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
                 Combo1.Text = Replace(armadoPrincipal, "/S", "")
                 Dim armadoAuxiliar As String
@@ -117,9 +117,9 @@ Public Class FrmSeds
                     End If
                 Next
                 If Combo2.Text <> "" Then
-                    UpdateAttByHandle(newBlockHandle.ToString, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
+                    UpdateAttByHandle(newBlockHandle, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
                 Else
-                    UpdateAttByHandle(newBlockHandle.ToString, Combo1.Text, "ARMADOP")
+                    UpdateAttByHandle(newBlockHandle, Combo1.Text, "ARMADOP")
                 End If
                 UpdateAttByHandle(newBlockHandle, Combo3.Text, "TCONDUCTOR")
                 UpdateAttByHandle(newBlockHandle, CboSubestaciones.Text, "SED")
@@ -130,9 +130,9 @@ Public Class FrmSeds
 
             Else
                 If Combo2.Text <> "" Then
-                    UpdateAttByHandle(HandleBlock.ToString, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
+                    UpdateAttByHandle(HandleBlock, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
                 Else
-                    UpdateAttByHandle(HandleBlock.ToString, Combo1.Text, "ARMADOP")
+                    UpdateAttByHandle(HandleBlock, Combo1.Text, "ARMADOP")
                 End If
                 UpdateAttByHandle(HandleBlock, Combo3.Text, "TCONDUCTOR")
                 UpdateAttByHandle(HandleBlock, CboSubestaciones.Text, "SED")
