@@ -80,7 +80,7 @@ Public Class Herramientas
     End Sub
 
     <CommandMethod("FFIND")>
-    Public Sub EditObject()
+    Public Sub BuscarObjeto()
         Dim fxp As New FrmBuscar
         Application.ShowModalDialog(fxp)
     End Sub
@@ -1099,7 +1099,7 @@ Public Class Herramientas
 
     ' MOSTRAR GOOGLE EARTH  
     <CommandMethod("VGE")>
-    Public Sub VerGE_Click()
+    Public Sub VerGE()
 
         ' The file is recreated at this fixed path on every run; FileMode.Create truncates any
         ' earlier content.
@@ -1320,7 +1320,7 @@ Public Class Herramientas
     End Sub
 
     <CommandMethod("ViewUnViewCaidaAP")>
-    Public Sub ViewDiagramCarga()
+    Public Sub ViewDiagramCargaAP()
         ' From state 0 this draws the AP diagram and leaves state 2, so the next call restores the
         ' network. Calls therefore alternate between the two views.
         If Application.GetSystemVariable("USERI1") = 0 Then

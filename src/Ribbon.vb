@@ -155,10 +155,10 @@ Public Class Ribbon
         Dim ribPanelSource As New RibbonPanelSource With {
             .Title = "Diseño"
         }
-        Dim newDatosGeneralesPanel As New RibbonPanel With {
+        Dim newPanel As New RibbonPanel With {
             .Source = ribPanelSource
         }
-        ribTab.Panels.Add(newDatosGeneralesPanel)
+        ribTab.Panels.Add(newPanel)
 
         'Diseño
         Dim rrp As New RibbonRowPanel
@@ -497,7 +497,7 @@ Public Class Ribbon
         Dim ribPanelSource As New RibbonPanelSource With {
             .Title = "Reportes"
         }
-        Dim newDatosGeneralesPanel As New RibbonPanel With {
+        Dim newPanel As New RibbonPanel With {
             .Source = ribPanelSource
         }
         Dim but As New RibbonButton
@@ -513,7 +513,7 @@ Public Class Ribbon
 
         ' The panel's place on the tab depends only on when it is added. The PMT button added
         ' afterwards still appears, because the panel shows its source.
-        ribTab.Panels.Add(newDatosGeneralesPanel)
+        ribTab.Panels.Add(newPanel)
 
         but = New RibbonButton
         but.Text = "PMT"
