@@ -31,11 +31,11 @@ Class FrmEstructuras
                     TipoBloque = "MT_PD"
                 End If
 
-                Dim Falsos As List(Of String) = Funciones.ObtenerNombresBloques(TipoBloque)
+                Dim NombresBloques As List(Of String) = Funciones.ObtenerNombresBloques(TipoBloque)
 
                 CboSoportes.Items.Clear()
 
-                For Each acadBlock As String In Falsos
+                For Each acadBlock As String In NombresBloques
                     CboSoportes.Items.Add(acadBlock)
                 Next
                 Dim MxCimentacionCombo As Object(,)
@@ -77,7 +77,7 @@ Class FrmEstructuras
             End Try
 
             'BLOQUES
-            If InStr(1, Funciones.GetByHandle(HandleBlock.ToString(), "ARMADOP"), "+") <> 0 Then
+            If InStr(1, Funciones.GetByHandle(HandleBlock, "ARMADOP"), "+") <> 0 Then
                 Dim ArmadoP As String = Mid(Funciones.GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, Funciones.GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
                 Combo1.Text = Replace(ArmadoP, "/S", "")
                 Dim ArmadoS As String = Mid(Funciones.GetByHandle(HandleBlock, "ARMADOP"), InStr(1, Funciones.GetByHandle(HandleBlock, "ARMADOP"), "+") + 1, Len(Funciones.GetByHandle(HandleBlock, "ARMADOP")))
@@ -125,17 +125,17 @@ Class FrmEstructuras
             Dim blockIdx As ObjectId = acCurDb.GetObjectId(False, New Handle(Int64.Parse(HandleBlock, System.Globalization.NumberStyles.AllowHexSpecifier)), 0)
             Dim acEnt As BlockReference = acTrans.GetObject(blockIdx, OpenMode.ForRead)
 
-            Dim SED As Object
+            Dim EsMT As Object
             Dim prefixList As String() = {"MT_SOP", "MT_PD", "MT_SED"}
-            ' SED is True for MT_SOP, MT_PD and MT_SED names. It selects the KSP/KAP lookup and
+            ' EsMT is True for MT_SOP, MT_PD and MT_SED names. It selects the KSP/KAP lookup and
             ' turns off automatic armado.
-            SED = prefixList.Any(Function(prefix) acEnt.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+            EsMT = prefixList.Any(Function(prefix) acEnt.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
             ' The armado is written back in the same "principal+auxiliar" form that Load splits.
             ' "/S" is not added back.
             If Combo2.Text <> "" Then
-                UpdateAttByHandle(HandleBlock.ToString(), Combo1.Text + "+" + Combo2.Text, "ARMADOP")
+                UpdateAttByHandle(HandleBlock, Combo1.Text + "+" + Combo2.Text, "ARMADOP")
             Else
-                UpdateAttByHandle(HandleBlock.ToString(), Combo1.Text, "ARMADOP")
+                UpdateAttByHandle(HandleBlock, Combo1.Text, "ARMADOP")
             End If
             ' Check boxes are stored as 1 or 0, which Load turns back into Checked.
             UpdateAttByHandle(HandleBlock, If(ChkAutoArmado.Checked, 1, 0), "AUTOARMADO")
@@ -143,8 +143,8 @@ Class FrmEstructuras
             UpdateAttByHandle(HandleBlock, If(ChkVf.Checked, 1, 0), "VANOFLOJO")
             UpdateAttByHandle(HandleBlock, CboCimentaciones.Text, "CIMENTACION")
             UpdateAttByHandle(HandleBlock, TxtConductor.Text, "")
-            UpdateAttByHandle(HandleBlock, Insertar.FindKsp(TxtConductor.Text, SED), "KSP")
-            UpdateAttByHandle(HandleBlock, Insertar.FindKap(TxtConductor.Text, SED), "KAP")
+            UpdateAttByHandle(HandleBlock, Insertar.FindKsp(TxtConductor.Text, EsMT), "KSP")
+            UpdateAttByHandle(HandleBlock, Insertar.FindKap(TxtConductor.Text, EsMT), "KAP")
             UpdateAttByHandle(HandleBlock, TextComent.Text, "COMENTARIO")
 
             UpdateAttByHandle(HandleBlock, TxtCantidad.Text, "POSTE_CANT")
@@ -194,7 +194,7 @@ Class FrmEstructuras
                 UpdateAttByHandle(PrevHandle, UpdateDeleteHandlesP, "DELHANDLES")
                 HandleBlock = NuevoBloque
             End If
-            If SED <> True And ChkAutoArmado.Checked Then
+            If EsMT <> True And ChkAutoArmado.Checked Then
                 ' Armado is recomputed both for this structure and for the one named in its
                 ' PREVHANDLE.
                 UpdateAttByHandle(HandleBlock, Funciones.AutoArmado(HandleBlock), "ARMADOP")

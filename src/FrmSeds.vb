@@ -53,19 +53,19 @@ Public Class FrmSeds
                 docs.MdiActiveDocument.Editor.WriteMessage("No está conectado a una DB" & vbCrLf & ex.Message)
             End Try
 
-            Dim handleArmado As String
+            Dim armadoPrincipal As String
             ' ARMADOP holds "principal+auxiliar", split at the first "+", and "/S" is removed from
             ' both parts. Example: "A1/S+A2" gives Combo1 "A1" and Combo2 "A2". With no "+", the
             ' whole value goes to Combo1.
-            If InStr(1, GetByHandle(HandleBlock.ToString, "ARMADOP"), "+") Then
-                handleArmado = Mid(GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
-                Combo1.Text = Replace(handleArmado, "/S", "")
-                Dim handleArmado2 As String
-                handleArmado2 = Mid(GetByHandle(HandleBlock, "ARMADOP"), InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") + 1, Len(GetByHandle(HandleBlock, "ARMADOP")))
-                Combo2.Text = Replace(handleArmado2, "/S", "")
+            If InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") Then
+                armadoPrincipal = Mid(GetByHandle(HandleBlock, "ARMADOP"), 1, InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") - 1)
+                Combo1.Text = Replace(armadoPrincipal, "/S", "")
+                Dim armadoAuxiliar As String
+                armadoAuxiliar = Mid(GetByHandle(HandleBlock, "ARMADOP"), InStr(1, GetByHandle(HandleBlock, "ARMADOP"), "+") + 1, Len(GetByHandle(HandleBlock, "ARMADOP")))
+                Combo2.Text = Replace(armadoAuxiliar, "/S", "")
             Else
-                handleArmado = GetByHandle(HandleBlock, "ARMADOP")
-                Combo1.Text = Replace(handleArmado, "/S", "")
+                armadoPrincipal = GetByHandle(HandleBlock, "ARMADOP")
+                Combo1.Text = Replace(armadoPrincipal, "/S", "")
                 Combo2.Text = ""
             End If
 
@@ -99,40 +99,40 @@ Public Class FrmSeds
 
         Using acTrans As Transaction = acCurDb.TransactionManager.StartTransaction()
             Dim handleAntiguo As String = HandleBlock
-            Dim newBlockName As String = HandleBlock
+            Dim newBlockHandle As String = HandleBlock
             ' The block is replaced only when the chosen type differs from the current block name.
-            ' After that, newBlockName holds the new block's handle, not a name.
+            ' After that, newBlockHandle holds the new block's handle.
             If CboTipoSeds.Text <> ObtenerNombreBloquePorHandle(HandleBlock) Then
-                newBlockName = BlockReferenceReplace(HandleBlock, CboTipoSeds.Text)
-                ActualizarReferenciasHandleP(HandleBlock, newBlockName)
+                newBlockHandle = BlockReferenceReplace(HandleBlock, CboTipoSeds.Text)
+                ActualizarReferenciasHandleP(HandleBlock, newBlockHandle)
                 ' ESTRUCTURA stores the block's own handle, so it must be rewritten after the
                 ' replacement.
-                UpdateAttByHandle(newBlockName, newBlockName, "ESTRUCTURA")
-                Dim delHan() As String = Split(GetByHandle(newBlockName, "DELHANDLES"), "/")
+                UpdateAttByHandle(newBlockHandle, newBlockHandle, "ESTRUCTURA")
+                Dim delHan() As String = Split(GetByHandle(newBlockHandle, "DELHANDLES"), "/")
                 ' Index 0 is skipped. Every later handle in DELHANDLES gets the new block's handle
                 ' as its PREVHANDLE.
                 For i As Integer = 0 To delHan.Length - 1
                     If i <> 0 Then
-                        UpdateAttByHandle(delHan(i), newBlockName, "PREVHANDLE")
+                        UpdateAttByHandle(delHan(i), newBlockHandle, "PREVHANDLE")
                     End If
                 Next
                 If Combo2.Text <> "" Then
-                    UpdateAttByHandle(newBlockName.ToString, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
+                    UpdateAttByHandle(newBlockHandle, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
                 Else
-                    UpdateAttByHandle(newBlockName.ToString, Combo1.Text, "ARMADOP")
+                    UpdateAttByHandle(newBlockHandle, Combo1.Text, "ARMADOP")
                 End If
-                UpdateAttByHandle(newBlockName, Combo3.Text, "TCONDUCTOR")
-                UpdateAttByHandle(newBlockName, CboSubestaciones.Text, "SED")
-                UpdateAttByHandle(newBlockName, TextComent.Text, "COMENTARIO")
-                UpdateAttByHandle(newBlockName, TxtPotenciaA.Text, "KVA")
-                UpdateAttByHandle(newBlockName, TxtTensionP.Text, "TENSIONP")
-                UpdateAttByHandle(newBlockName, TxtTensionS.Text, "TENSIONS")
+                UpdateAttByHandle(newBlockHandle, Combo3.Text, "TCONDUCTOR")
+                UpdateAttByHandle(newBlockHandle, CboSubestaciones.Text, "SED")
+                UpdateAttByHandle(newBlockHandle, TextComent.Text, "COMENTARIO")
+                UpdateAttByHandle(newBlockHandle, TxtPotenciaA.Text, "KVA")
+                UpdateAttByHandle(newBlockHandle, TxtTensionP.Text, "TENSIONP")
+                UpdateAttByHandle(newBlockHandle, TxtTensionS.Text, "TENSIONS")
 
             Else
                 If Combo2.Text <> "" Then
-                    UpdateAttByHandle(HandleBlock.ToString, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
+                    UpdateAttByHandle(HandleBlock, Combo1.Text & "+" & Combo2.Text, "ARMADOP")
                 Else
-                    UpdateAttByHandle(HandleBlock.ToString, Combo1.Text, "ARMADOP")
+                    UpdateAttByHandle(HandleBlock, Combo1.Text, "ARMADOP")
                 End If
                 UpdateAttByHandle(HandleBlock, Combo3.Text, "TCONDUCTOR")
                 UpdateAttByHandle(HandleBlock, CboSubestaciones.Text, "SED")

@@ -376,9 +376,8 @@ Public Class Funciones
     ''' </summary>
     Public Overloads Shared Function utm_gsm(ByVal utm As Point3d) As Point3d
         ' A missing Zhuso comes back as Nothing, which CInt turns into 0.
-        Dim Petroleo = LeerValorPorClave("Zhuso")
-        Dim zcc As Integer = CInt(Petroleo)
-        Dim hence As String = CStr(LeerValorPorClave("Hemis"))
+        Dim zcc As Integer = CInt(LeerValorPorClave("Zhuso"))
+        Dim Hemisferio As String = CStr(LeerValorPorClave("Hemis"))
 
         ' a and b are the WGS84 semi-major and semi-minor axes. e is the second eccentricity, and
         ' c = a²/b is the polar radius of curvature.
@@ -393,7 +392,7 @@ Public Class Funciones
         utm = New Point3d(utm.X - 500000, utm.Y, utm.Z)
         ' The 500 000 m false easting has just been removed. Only the exact text "SUR" also
         ' removes the 10 000 000 m false northing; any other Hemis value is taken as north.
-        If hence = "SUR" Then
+        If Hemisferio = "SUR" Then
             utm = New Point3d(utm.X, utm.Y - 10000000, utm.Z)
         End If
         ' This is the central meridian of the zone in degrees; zone 18 gives 6·18 − 183 = −75.
@@ -419,7 +418,7 @@ Public Class Funciones
         Dim epsilon1 As Double = (5 * epsilon * epsilon / 3)
         Dim Betha As Double = (35 * epsilon * epsilon * epsilon / 27)
 
-        Dim AA0 As Double = 0.9996 * c * (Bo - epsilon * sen4BoCoscwBo + epsilon1 * sen6BoCoscwBo - Betha * sen8BoCoscwBo)
+        Dim AA0 As Double = ko * c * (Bo - epsilon * sen4BoCoscwBo + epsilon1 * sen6BoCoscwBo - Betha * sen8BoCoscwBo)
         b = (utm.Y - AA0) / m
 
         'Se calcula el valor de phi1
@@ -823,7 +822,7 @@ Public Class Funciones
             Dim var_PosteResult As String = ss.ToString() + " 0 0 0 0 0 0 0"
             'crea las variables necesarias para realizar el campo
             Dim var_Count As Double = 0
-            Dim var_Pat As String
+            Dim var_ArmadoAux As String
             If selRes.Status = PromptStatus.OK Then
                 ' Iterate through the selection set
                 For Each acEntObj As SelectedObject In selSet
@@ -836,15 +835,15 @@ Public Class Funciones
                                 Case "ARMADOP"
                                     Dim matArmaP() As String = Split(attRef.TextString, "+")
                                     If matArmaP.Length = 1 Then
-                                        var_Pat = -1
+                                        var_ArmadoAux = -1
                                     Else
-                                        var_Pat = Mid(matArmaP(1), 2, 1)
+                                        var_ArmadoAux = Mid(matArmaP(1), 2, 1)
                                     End If
                                     ' The digit is the second character of the part before '+'
                                     ' and, if present, of the part after it. Text without '+'
                                     ' passes −1, so only one entry is raised. Digits must be 1–7
                                     ' to fit the vector.
-                                    var_PosteResult = Sum2Matrix(var_PosteResult, CInt(Mid(matArmaP(0), 2, 1)), var_Pat)
+                                    var_PosteResult = Sum2Matrix(var_PosteResult, CInt(Mid(matArmaP(0), 2, 1)), var_ArmadoAux)
                             End Select
                         Next
 
@@ -1537,12 +1536,12 @@ Public Class Funciones
             Dim acBlkTblRec1 As BlockTableRecord
             acBlkTblRec1 = tr.GetObject(acBlkTbl(BlockTableRecord.ModelSpace), OpenMode.ForWrite)
 
-            Dim PuntoNew As New BlockReference(pto, acBlkTblRec.ObjectId)
-            PuntoNew.Rotation = angleInsertBL
-            PuntoNew.Layer = currentLayer
+            Dim BloqueNuevo As New BlockReference(pto, acBlkTblRec.ObjectId)
+            BloqueNuevo.Rotation = angleInsertBL
+            BloqueNuevo.Layer = currentLayer
 
-            acBlkTblRec1.AppendEntity(PuntoNew)
-            tr.AddNewlyCreatedDBObject(PuntoNew, True)
+            acBlkTblRec1.AppendEntity(BloqueNuevo)
+            tr.AddNewlyCreatedDBObject(BloqueNuevo, True)
 
             ' Ahora añadimos atributos con los valores guardados
             If acBlkTblRec.HasAttributeDefinitions Then
@@ -1554,7 +1553,7 @@ Public Class Funciones
                         Dim attRef As New AttributeReference()
                         ' Using the new reference's BlockTransform places the attribute where the
                         ' definition puts it relative to the inserted block.
-                        attRef.SetAttributeFromBlock(attDef, PuntoNew.BlockTransform)
+                        attRef.SetAttributeFromBlock(attDef, BloqueNuevo.BlockTransform)
 
                         If attDef.IsMTextAttributeDefinition Then
                             attRef.UpdateMTextAttribute()
@@ -1565,7 +1564,7 @@ Public Class Funciones
                             attRef.TextString = dicAttributes(attDef.Tag)
                         End If
 
-                        PuntoNew.AttributeCollection.AppendAttribute(attRef)
+                        BloqueNuevo.AttributeCollection.AppendAttribute(attRef)
                         tr.AddNewlyCreatedDBObject(attRef, True)
                     End If
                 Next
@@ -1573,7 +1572,7 @@ Public Class Funciones
 
             tr.Commit()
 
-            Return PuntoNew.Handle.ToString
+            Return BloqueNuevo.Handle.ToString
 
         End Using
 
@@ -1826,11 +1825,11 @@ Public Class Funciones
         acRegAppTbl = tr.GetObject(db.RegAppTableId, OpenMode.ForRead)
 
         If acRegAppTbl.Has(appName) = False Then
-            Dim rrr As New RegAppTableRecord()
-            rrr.Name = appName
+            Dim acRegAppTblRec As New RegAppTableRecord()
+            acRegAppTblRec.Name = appName
             acRegAppTbl.UpgradeOpen()
-            acRegAppTbl.Add(rrr)
-            tr.AddNewlyCreatedDBObject(rrr, True)
+            acRegAppTbl.Add(acRegAppTblRec)
+            tr.AddNewlyCreatedDBObject(acRegAppTblRec, True)
         End If
 
         ' Obtener XData existente
@@ -1880,10 +1879,10 @@ Public Class Funciones
     End Function
 
     ''' <summary>
-    ''' Returns the names of all block definitions starting with startLayer, compared
+    ''' Returns the names of all block definitions starting with prefijo, compared
     ''' case-sensitively; anonymous and layout blocks are included when they match.
     ''' </summary>
-    Public Shared Function ObtenerNombresBloques(ByVal startLayer As String) As List(Of String)
+    Public Shared Function ObtenerNombresBloques(ByVal prefijo As String) As List(Of String)
         Dim doc As Document = Core.Application.DocumentManager.MdiActiveDocument
         Dim db As Database = doc.Database
         Dim ed As Editor = doc.Editor
@@ -1902,7 +1901,7 @@ Public Class Funciones
                 Dim nombreBloque As String = blkDef.Name
 
                 ' Verificar si el nombre del bloque cumple con la condición de inicio del texto
-                If nombreBloque.StartsWith(startLayer) Then
+                If nombreBloque.StartsWith(prefijo) Then
 
                     listaNombres.Add(nombreBloque)
                 End If
