@@ -186,11 +186,7 @@ Class FrmEstructuras
                 Dim DeleteHandlesP As String = Funciones.GetByHandle(PrevHandle, "DELHANDLES")
                 ' Inside the previous structure's DELHANDLES list, the old handle text is swapped
                 ' for the new one.
-                Dim PartesDeleteP As String() = Split(DeleteHandlesP, "/")
-                For k As Integer = 0 To PartesDeleteP.Length - 1
-                    If PartesDeleteP(k) = HandleBlock Then PartesDeleteP(k) = NuevoBloque
-                Next
-                Dim UpdateDeleteHandlesP As String = Join(PartesDeleteP, "/")
+                Dim UpdateDeleteHandlesP As String = Funciones.ReemplazarEnDelHandles(DeleteHandlesP, HandleBlock, NuevoBloque)
                 UpdateAttByHandle(PrevHandle, UpdateDeleteHandlesP, "DELHANDLES")
                 HandleBlock = NuevoBloque
             End If

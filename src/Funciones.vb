@@ -1579,6 +1579,18 @@ Public Class Funciones
     End Function
 
     ''' <summary>
+    ''' Swaps handleAntiguo for handleNuevo in a "/"-separated DELHANDLES list. Only a whole entry
+    ''' matches, so "0/1C/1C6" with 1C becomes "0/N/1C6".
+    ''' </summary>
+    Public Shared Function ReemplazarEnDelHandles(ByVal lista As String, ByVal handleAntiguo As String, ByVal handleNuevo As String) As String
+        Dim partes As String() = Split(lista, "/")
+        For k As Integer = 0 To partes.Length - 1
+            If partes(k) = handleAntiguo Then partes(k) = handleNuevo
+        Next
+        Return Join(partes, "/")
+    End Function
+
+    ''' <summary>
     ''' Rewrites HANDLEP from handleAntiguo to handleNuevo on every block reference in the drawing.
     ''' The tag matches in any case and the value must match exactly. Only the first matching
     ''' HANDLEP of each block is changed.

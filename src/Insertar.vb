@@ -1239,11 +1239,7 @@ Public Class Insertar
             Dim delhand2 As String = GetByHandle(hPPoste, "DELHANDLES")
             ' The start pole stops listing the old end pole and lists the new middle pole instead.
             ' Example: '/2A3/2B1', with end pole 2B1 and new pole 2C0, becomes '/2A3/2C0'.
-            Dim PartesDelhand2 As String() = Split(delhand2, "/")
-            For k As Integer = 0 To PartesDelhand2.Length - 1
-                If PartesDelhand2(k) = hDPoste Then PartesDelhand2(k) = HDPoste1
-            Next
-            UpdateAttByHandle(hPPoste, Join(PartesDelhand2, "/"), "DELHANDLES")
+            UpdateAttByHandle(hPPoste, ReemplazarEnDelHandles(delhand2, hDPoste, HDPoste1), "DELHANDLES")
             trans.Commit()
         End Using
     End Sub
