@@ -416,15 +416,10 @@ Public Class CaidaTension
                         Dim V As String = Att.TextString
                         Dim Vfs As String() = V.Split(New Char() {CChar("/")})
                         If Vfs.Length = 2 Then
-                            ' With two parts, both voltages take the second one, so "380/220"
-                            ' gives 220 for each. If there is no TENSIONS attribute, or it has
-                            ' more than two parts, both stay at 0.
-                            If Double.TryParse(Vfs(1), V1f) Then
-                                V3f = V1f
-                            Else
-                                V3f = 220
-                                V1f = 220
-                            End If
+                            ' As in the SP run, "380/220" gives V3f 380 and V1f 220. If there is
+                            ' no TENSIONS attribute, or it has more than two parts, both stay at 0.
+                            If Not Double.TryParse(Vfs(0), V3f) Then V3f = 220
+                            If Not Double.TryParse(Vfs(1), V1f) Then V1f = 220
                         ElseIf Vfs.Length = 1 Then
                             If Double.TryParse(Vfs(0), V1f) Then
                                 V3f = V1f

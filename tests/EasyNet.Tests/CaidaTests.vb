@@ -54,14 +54,18 @@ Public Class CaidaTests
     <Fact>
     Public Sub CaidaAPTomaLasLuminariasYNoDuplicaLaDerivacion()
         DibujarCircuito()
-        Escribir("ALU", P(70, 60), P(75, 65), "", "ALU", P(10, 60), P(5, 65), "", "ViewUnViewCaidaAP")
-        ' 70 W * 1 / (220 V * 0.9) = 0.3535 A per luminaire; KAP 3.535.
+        Escribir("ALU", P(70, 60), P(75, 65), "", "ALU", P(10, 60), P(5, 65), "")
+        ' The luminaire at 10,60 is two-phase; the SED's TENSIONS is 380/220.
+        EasyNet.Funciones.UpdateAttByHandle(Bloques("BT_ALU").Single(Function(b) Atributos(b)("HANDLEP") = Poste(10, 60).Handle.ToString()).Handle.ToString(), "2F", "TIPOCARGA")
+        Escribir("ViewUnViewCaidaAP")
+        ' 1F: 70 W * 1 / (220 V * 0.9) = 0.3535 A; 2F: 70 W / (1.732 * 380 V * 0.9) = 0.1182 A; KAP 3.535.
         Assert.Equal(0.353535, Valor(70, 60, "CORRIENTEAP"), 4)
-        Assert.Equal(0.707071, Valor(40, 60, "CORRIENTEAP"), 4)
-        Assert.Equal(0.707071, Valor(40, 30, "CORRIENTEAP"), 4)
-        Assert.Equal(0.074985, Valor(40, 30, "CAIDAAP"), 4)
-        Assert.Equal(0.14997, Valor(40, 60, "CAIDAAP"), 4)
-        Assert.Equal(0.187462, Valor(10, 60, "CAIDAAP"), 4)
+        Assert.Equal(0.118174, Valor(10, 60, "CORRIENTEAP"), 4)
+        Assert.Equal(0.471709, Valor(40, 60, "CORRIENTEAP"), 4)
+        Assert.Equal(0.471709, Valor(40, 30, "CORRIENTEAP"), 4)
+        Assert.Equal(0.050025, Valor(40, 30, "CAIDAAP"), 4)
+        Assert.Equal(0.10005, Valor(40, 60, "CAIDAAP"), 4)
+        Assert.Equal(0.112582, Valor(10, 60, "CAIDAAP"), 4)
         Assert.Equal(3, Poste(10, 60).ColorIndex)
     End Sub
 
