@@ -40,13 +40,16 @@ Public Class FmExportar
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' BT export. The MT branch below differs only in the block names, the header row and the
         ' SED lookup.
+        If Label2.Text = "" Then
+            MsgBox("Seleccione primero el folder con los archivos Easynet", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         If RadioButton1.Checked Then
 
             ProgressBar1.Minimum = 0
             ProgressBar1.Value = 0
-            ' CInt fails on the empty Label1 if Buscar was never run. Setting ProgressBar1.Value
-            ' to n throws once n passes Maximum, so the folder must not gain .dwg files between
-            ' Buscar and Exportar.
+            ' Buscar has filled Label1. Setting ProgressBar1.Value to n throws once n passes
+            ' Maximum, so the folder must not gain .dwg files between Buscar and Exportar.
             ProgressBar1.Maximum = CInt(Label1.Text)
 
             Dim app As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass
@@ -328,15 +331,19 @@ Public Class FmExportar
 
                                                 Case "SED"
                                                     ' "-" means no linked object and is written as is.
-                                                    ' Any other value must be a bare hexadecimal handle
-                                                    ' in this drawing.
+                                                    ' Any other value should be a bare hexadecimal handle
+                                                    ' in this drawing; text that is not one is written
+                                                    ' as is too.
                                                     If ar.TextString <> "-" Then
                                                         ' AllowHexSpecifier takes digits without a "0x"
-                                                        ' prefix: "2A3F" gives handle 10815. Text that is
-                                                        ' not hex throws FormatException, which nothing in
-                                                        ' this handler catches.
-                                                        Dim id_poste As Object = db.GetObjectId(False, New Handle(Long.Parse(ar.TextString, _
-                                              Globalization.NumberStyles.AllowHexSpecifier)), 0)
+                                                        ' prefix: "2A3F" gives handle 10815.
+                                                        Dim h As Long
+                                                        Dim id_poste As ObjectId
+                                                        If Not Long.TryParse(ar.TextString, Globalization.NumberStyles.AllowHexSpecifier, Nothing, h) _
+                                                            OrElse Not db.TryGetObjectId(New Handle(h), id_poste) Then
+                                                            sht.Cells(fila, i + 3).Value = ar.TextString
+                                                            Exit Select
+                                                        End If
                                                         Dim obj As Object = tr.GetObject(id_poste, OpenMode.ForRead)
                                                         ' obj is late-bound, so AttributeCollection is
                                                         ' resolved at run time. The handle must name a block

@@ -705,6 +705,11 @@ Namespace Autodesk.AutoCAD.DatabaseServices
             Dim o As DBObject = Nothing
             Return If(Objs.TryGetValue(objHandle.Value, o), o.ObjectId, Nothing)
         End Function
+        ''' <summary>True, with its id, when an object has that handle.</summary>
+        Public Function TryGetObjectId(objHandle As Handle, ByRef id As ObjectId) As Boolean
+            id = GetObjectId(False, objHandle, 0)
+            Return id.IsValid
+        End Function
         Public Sub ReadDwgFile(fileName As String, share As IO.FileShare, allowCPConversion As Boolean, password As String)
             DwgFile.Read(Me, fileName)
         End Sub

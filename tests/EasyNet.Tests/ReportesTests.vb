@@ -70,11 +70,19 @@ Public Class ReportesTests
     <Fact>
     Public Sub ExpExportaLaCarpetaDeDibujosBTyMTaUnLibro()
         Red()
+        ' El SED del punto de diseño con un texto que no es un handle.
+        EasyNet.Funciones.UpdateAttByHandle(Bloques("MT_PD")(0).Handle.ToString(), "Proyectada", "SED")
         Dim dir = Carpeta()
         Escribir("SAVE " & Path.Combine(dir, "red1.dwg"))
+        Dim aviso As String = Nothing
         For Each bt In {True, False}
             Dim libro = Path.Combine(dir, If(bt, "bt.xlsx", "mt.xlsx"))
             AlAbrir(Of EasyNet.FmExportar)(Sub(f)
+                                               ' Exportar antes de elegir la carpeta solo avisa.
+                                               If bt Then
+                                                   AlMensaje(Sub(t) aviso = t)
+                                                   f.Button2.PerformClick()
+                                               End If
                                                AlDialogo(Sub(d)
                                                              f.FolderBrowserDialog1.SelectedPath = dir
                                                              Controles(d).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
@@ -102,11 +110,13 @@ Public Class ReportesTests
                     ' La fila de la SED: SED y TCOND bajo sus cabeceras.
                     Assert.Equal({sed("SED"), sed("TCONDUCTOR")}, {9, 10}.Select(Function(c) filas(0).Cell(c).GetString()))
                 Else
+                    Assert.Equal("Proyectada", filas(0).Cell(9).GetString())
                     ' El SED del poste MT lleva el handle de la SED; la hoja muestra el SED de esta, y TCOND y VANO siguen.
                     Assert.Equal({sed("SED"), Atributos(estructuras.Last())("TCONDUCTOR"), "40"}, {9, 10, 11}.Select(Function(c) ultimo.Cell(c).GetString()))
                 End If
             End Using
         Next
+        Assert.Equal("Seleccione primero el folder con los archivos Easynet", aviso)
     End Sub
 
     <Fact>
